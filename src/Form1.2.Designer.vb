@@ -1,0 +1,44 @@
+Partial Class Form1
+	Inherits System.Windows.Forms.Form
+	Friend WithEvents Label1 As System.Windows.Forms.Label
+	Friend WithEvents Label2 As System.Windows.Forms.Label
+	Friend WithEvents Label3 As System.Windows.Forms.Label
+	Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+	Friend WithEvents Check1 As System.Windows.Forms.CheckBox
+	Friend WithEvents Check2 As System.Windows.Forms.CheckBox
+	Friend WithEvents Check3 As System.Windows.Forms.CheckBox
+	Friend WithEvents Check4 As System.Windows.Forms.CheckBox
+	Friend WithEvents Label4 As System.Windows.Forms.Label
+	Friend WithEvents Label5 As System.Windows.Forms.Label
+	Friend WithEvents Label6 As System.Windows.Forms.Label
+	Friend WithEvents Label8 As System.Windows.Forms.Label
+	Friend WithEvents Label7 As System.Windows.Forms.Label
+	Friend WithEvents Label9 As System.Windows.Forms.Label
+	Friend WithEvents Label10 As System.Windows.Forms.Label
+	Friend WithEvents Label11 As System.Windows.Forms.Label
+	Friend WithEvents Label12 As System.Windows.Forms.Label
+	Friend WithEvents Label13 As System.Windows.Forms.Label
+	Friend WithEvents Label14 As System.Windows.Forms.Label
+	Friend WithEvents Text1 As System.Windows.Forms.TextBox
+	Friend WithEvents Text2 As System.Windows.Forms.TextBox
+	Friend WithEvents Text3 As System.Windows.Forms.TextBox
+	Friend WithEvents Text4 As System.Windows.Forms.ComboBox
+	Friend WithEvents Text5 As System.Windows.Forms.TextBox
+	Friend WithEvents Text6 As System.Windows.Forms.TextBox
+	Friend WithEvents Text7 As System.Windows.Forms.TextBox
+	Friend WithEvents Text8 As System.Windows.Forms.TextBox
+	Friend WithEvents Text9 As System.Windows.Forms.TextBox
+	Friend WithEvents Text10 As System.Windows.Forms.TextBox
+	Friend WithEvents Text11 As System.Windows.Forms.TextBox
+	Friend WithEvents Text12 As System.Windows.Forms.TextBox
+	Friend WithEvents Text13 As System.Windows.Forms.TextBox
+	Friend WithEvents Text14 As System.Windows.Forms.TextBox
+	Friend WithEvents Text15 As System.Windows.Forms.TextBox
+	Friend WithEvents Text16 As System.Windows.Forms.TextBox
+	Friend WithEvents Text17 As System.Windows.Forms.TextBox
+	Friend WithEvents Command1 As System.Windows.Forms.Button
+	Friend WithEvents Command2 As System.Windows.Forms.Button
+	Friend WithEvents Command3 As System.Windows.Forms.Button
+	Friend WithEvents Command4 As System.Windows.Forms.Button
+	Friend WithEvents Command5 As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,386 @@
+Module SkinSel
+
+    ''' <summary>
+    ''' Reads the saved theme from options.ini. The file must have exactly six lines, and the sixth
+    ''' is the theme path relative to the app folder. Any other line count, or no file at all,
+    ''' selects "Default".
+    ''' </summary>
+    Sub GetSkin()
+
+        Dim temp As String
+        Dim totline As Integer
+        totline = 0
+        If IO.File.Exists(AppPath() & "\options.ini") Then
+            Dim sr As IO.StreamReader
+
+            Dim tempstring As String
+            sr = IO.File.OpenText(AppPath() & "\options.ini")
+            ' This first pass only counts lines. The reader is then at the end of the file, so the
+            ' second pass opens the file again.
+            Do While sr.Peek <> -1
+                tempstring = sr.ReadLine
+                totline = totline + 1
+            Loop
+
+            sr.Close()
+
+
+            If totline <> 6 Then
+                Form1.ThemeSelection = "Default"
+            Else
+                sr = IO.File.OpenText(AppPath() & "\options.ini")
+
+                ' The first five values are read only to move the reader to line six. They are not
+                ' used here.
+                temp = sr.ReadLine
+                Dim tempmode As String = sr.ReadLine
+                Dim tempfixer As String = sr.ReadLine
+                Dim templogs As String = sr.ReadLine
+                Dim tempupdates As String = sr.ReadLine
+                Dim tempskin As String = sr.ReadLine
+                sr.Close()
+
+
+                Form1.ThemeSelection = tempskin
+            End If
+        Else
+            Form1.ThemeSelection = "Default"
+        End If
+
+    End Sub
+
+
+    Sub LoadSkinProperties()
+
+        ' Both lists are cleared so that calling this again does not repeat entries. ListBox2 is
+        ' not cleared here.
+        Form1.skinarr.Clear()
+        Form1.skinarrshort.Clear()
+        If IO.Directory.Exists(AppPath() & "\skins") = False Then
+            MsgBox(Form1.lngarr(345).ToString, MsgBoxStyle.Information, Form1.lngarr(344).ToString)
+            Form1.ThemeSelection = "Default"
+            ' With no skins folder, nothing is listed, so the list box gets no rows.
+            Exit Sub
+        End If
+
+
+        ' A missing theme file only resets the choice to "Default". The scan below still runs, so
+        ' the user can pick another theme.
+        If IO.File.Exists(AppPath() & "\" & Form1.ThemeSelection) = False Then
+            MsgBox(Form1.lngarr(346).ToString, MsgBoxStyle.Information, Form1.lngarr(344).ToString)
+            Form1.ThemeSelection = "Default"
+        End If
+        ScanDirectory(AppPath() & "\skins")
+        For Each pp As Object In Form1.skinarr
+            Dim p As String = CType(pp, String)
+            p = p.ToString
+            ' The short form is relative to the app folder, such as "skins\Blue\bcsmcskin.ini".
+            ' This is the same form that ThemeSelection holds, which lets MakeDefaultSkinSelection
+            ' compare them.
+            p = p.Replace(AppPath() & "\", "")
+            Form1.skinarrshort.Add(p)
+
+            Dim sr As IO.StreamReader
+
+
+            sr = IO.File.OpenText(AppPath() & "\" & p)
+            Dim ln As String = "None"
+            Dim ln2 As String = "None"
+            Do While sr.Peek <> -1
+
+
+                ln = sr.ReadLine
+
+
+                ' Only the first skinname= line counts. A file without one, or whose name is
+                ' literally "None", adds no row to the list box.
+                If ln.StartsWith("skinname=") = True Then
+                    ln2 = ln
+
+                    ln2 = ln2.Replace("skinname=", "")
+                    Exit Do
+
+                End If
+
+
+            Loop
+
+            sr.Close()
+            If ln2 <> "None" Then
+                Form2.ListBox2.Items.Add(ln2)
+            End If
+
+
+        Next
+        If Form2.ListBox2.Items.Count <= 0 Then
+            MsgBox(Form1.lngarr(347).ToString, MsgBoxStyle.Information, Form1.lngarr(344).ToString)
+            Form1.ThemeSelection = "Default"
+        End If
+
+
+    End Sub
+
+
+    ''' <summary>
+    ''' Walks the folder tree depth-first, adding a folder's files before those of its subfolders.
+    ''' This order sets the order of skinarr.
+    ''' </summary>
+    Sub ScanDirectory(ByVal path As String)
+
+        Dim directoryArray() As String
+
+
+        Dim searchTerm As String
+        searchTerm = "bcsmcskin.ini"
+        directoryArray = IO.Directory.GetFiles(path)
+        Dim i As String
+        For Each i In directoryArray
+
+
+            ' This is a case-insensitive suffix match. "myBCSMCskin.ini" also matches, not only a
+            ' file named exactly bcsmcskin.ini.
+            If i.ToString.ToLower.EndsWith(searchTerm.ToLower) Then
+                Form1.skinarr.Add(i)
+            End If
+        Next
+        Dim d As String
+        For Each d In IO.Directory.GetDirectories(path)
+            ScanDirectory(d)
+        Next
+    End Sub
+
+
+    Sub MakeDefaultSkinSelection()
+
+
+        Dim bfound As Boolean = False
+        Dim loopct As Integer = 0
+        ' loopct is a position in skinarrshort but is used as a ListBox2 index. The two line up
+        ' only while every scanned file has a skinname= line.
+        For Each k As Object In Form1.skinarrshort
+            Dim f As String = CType(k, String)
+            f = f.ToString
+            If f = Form1.ThemeSelection Then
+                bfound = True
+                Exit For
+            End If
+            loopct = loopct + 1
+        Next
+        ' If the saved theme is not in the list, the current selection is left as it is.
+        If bfound = True Then
+            Form2.ListBox2.SelectedIndex = loopct
+        End If
+
+
+    End Sub
+    Sub OverrideDefaultImages()
+
+        ' "Default" keeps the built-in images, and no theme file is read.
+        If Form1.ThemeSelection = "Default" Then
+            Exit Sub
+        End If
+
+        ' Stays True while images are swapped. If a Bitmap load throws, for example on a missing
+        ' image file, the method leaves early, so the flag stays True and the reader stays open.
+        Form1.bNoSwapImage = True
+
+
+        Dim temp As String
+        Dim path As String
+
+
+        path = Form1.ThemeSelection
+        ' Trims back to the last backslash to get the theme folder, e.g.
+        ' "skins\Blue\bcsmcskin.ini" becomes "skins\Blue\". ThemeSelection must contain a
+        ' backslash. Without one, the path shrinks to empty and Remove(-1) throws.
+        Do While path.EndsWith("\") = False
+
+            path = path.Remove(path.Length - 1, 1)
+
+        Loop
+
+
+        Dim sr As IO.StreamReader
+        sr = IO.File.OpenText(AppPath() & "\" & Form1.ThemeSelection)
+        ' Only keys found in the file replace a field. A missing key keeps the field's earlier
+        ' image, and a repeated key keeps the last value read.
+        Do While sr.Peek <> -1
+
+            temp = sr.ReadLine
+            If temp.StartsWith("preview=") = True Then
+                Dim str As String = temp
+
+
+                str = str.Replace("preview=", "")
+                ' path already ends in a backslash, so this joins with a doubled separator, which
+                ' Windows path handling accepts.
+                Dim pth As String = AppPath() & "\" & path & "\" & str
+                Dim img As New Bitmap(pth)
+                Form1.btpreview = img
+            ElseIf temp.StartsWith("background=") = True Then
+                Dim str As String = temp
+
+
+                str = str.Replace("background=", "")
+                Dim pth As String = AppPath() & "\" & path & "\" & str
+                Dim img As New Bitmap(pth)
+
+                Form1.btbackground = img
+            ElseIf temp.StartsWith("staticbutton=") = True Then
+                Dim str As String = temp
+
+
+                str = str.Replace("staticbutton=", "")
+                Dim pth As String = AppPath() & "\" & path & "\" & str
+                Dim img As New Bitmap(pth)
+
+                Form1.btstaticbutton = img
+            ElseIf temp.StartsWith("buttonhover=") = True Then
+                Dim str As String = temp
+
+                str = str.Replace("buttonhover=", "")
+                Dim pth As String = AppPath() & "\" & path & "\" & str
+                Dim img As New Bitmap(pth)
+
+                Form1.btbuttonhover = img
+            ElseIf temp.StartsWith("maindropdownicon=") = True Then
+                Dim str As String = temp
+
+
+                str = str.Replace("maindropdownicon=", "")
+                Dim pth As String = AppPath() & "\" & path & "\" & str
+                Dim img As New Bitmap(pth)
+
+                Form1.btmaindropdownicon = img
+
+            ElseIf temp.StartsWith("expandmenusicon=") = True Then
+                Dim str As String = temp
+
+
+                str = str.Replace("expandmenusicon=", "")
+                Dim pth As String = AppPath() & "\" & path & "\" & str
+                Dim img As New Bitmap(pth)
+
+                Form1.btexpandmenusicon = img
+            ElseIf temp.StartsWith("selectoptionicon=") = True Then
+                Dim str As String = temp
+
+
+                str = str.Replace("selectoptionicon=", "")
+                Dim pth As String = AppPath() & "\" & path & "\" & str
+                Dim img As New Bitmap(pth)
+
+                Form1.btselectoptionicon = img
+            ElseIf temp.StartsWith("exitbcsmcicon=") = True Then
+                Dim str As String = temp
+
+
+                str = str.Replace("exitbcsmcicon=", "")
+                Dim pth As String = AppPath() & "\" & path & "\" & str
+                Dim img As New Bitmap(pth)
+
+                Form1.btexitbcsmcicon = img
+            End If
+
+        Loop
+        sr.Close()
+        ' Every control below shares the same few Bitmap objects rather than getting copies of
+        ' them.
+        Form2.PictureBox1.Image = Form1.btpreview
+        Form1.BackgroundImage = Form1.btbackground
+        AboutBox1.BackgroundImage = Form1.btbackground
+        Form2.BackgroundImage = Form1.btbackground
+        Form3.BackgroundImage = Form1.btbackground
+        Form4.BackgroundImage = Form1.btbackground
+        Form5.BackgroundImage = Form1.btbackground
+        AboutBox1.OKButton.BackgroundImage = Form1.btstaticbutton
+        Form1.AboutToolStripMenuItem.Image = Form1.btselectoptionicon
+        Form1.BackupBCToolStripMenuItem.Image = Form1.btselectoptionicon
+        Form1.BCModUnpackerToolStripMenuItem.Image = Form1.btselectoptionicon
+        Form1.BCMPFixerToolStripMenuItem.Image = Form1.btselectoptionicon
+        Form1.BCSMCOptionsToolStripMenuItem.Image = Form1.btselectoptionicon
+        Form1.BCSMCToolStripMenuItem.Image = Form1.btselectoptionicon
+        Form1.BCSMCToolStripMenuItem1.Image = Form1.btexpandmenusicon
+        Form1.BCToolsToolStripMenuItem.Image = Form1.btexpandmenusicon
+        Form1.Button1.BackgroundImage = Form1.btstaticbutton
+        Form1.Button10.BackgroundImage = Form1.btstaticbutton
+        Form1.Button11.BackgroundImage = Form1.btstaticbutton
+        Form1.Button2.BackgroundImage = Form1.btstaticbutton
+        Form1.Button3.BackgroundImage = Form1.btstaticbutton
+        Form1.Button4.BackgroundImage = Form1.btstaticbutton
+        Form1.Button5.BackgroundImage = Form1.btstaticbutton
+        Form1.Button6.BackgroundImage = Form1.btstaticbutton
+        Form1.Button7.BackgroundImage = Form1.btstaticbutton
+        Form1.Button8.BackgroundImage = Form1.btstaticbutton
+        Form1.Button9.BackgroundImage = Form1.btstaticbutton
+        Form1.Command1.BackgroundImage = Form1.btstaticbutton
+        Form1.Command2.BackgroundImage = Form1.btstaticbutton
+        Form1.Command3.BackgroundImage = Form1.btstaticbutton
+        Form1.Command4.BackgroundImage = Form1.btstaticbutton
+        Form1.Command5.BackgroundImage = Form1.btstaticbutton
+        Form1.Command6.BackgroundImage = Form1.btstaticbutton
+        Form1.Command7.BackgroundImage = Form1.btstaticbutton
+        Form1.Command8.BackgroundImage = Form1.btstaticbutton
+        Form1.Command9.BackgroundImage = Form1.btstaticbutton
+        Form1.Command10.BackgroundImage = Form1.btstaticbutton
+        Form1.Command11.BackgroundImage = Form1.btstaticbutton
+        Form1.Command12.BackgroundImage = Form1.btstaticbutton
+        Form1.Command13.BackgroundImage = Form1.btstaticbutton
+        Form1.Command14.BackgroundImage = Form1.btstaticbutton
+        Form1.Command15.BackgroundImage = Form1.btstaticbutton
+        Form1.Command16.BackgroundImage = Form1.btstaticbutton
+        Form1.Command17.BackgroundImage = Form1.btstaticbutton
+        Form1.Command18.BackgroundImage = Form1.btstaticbutton
+        Form1.ExitBCSMCToolStripMenuItem.Image = Form1.btexitbcsmcicon
+        Form1.FastBCSMCToolStripMenuItem.Image = Form1.btselectoptionicon
+        Form1.HelpToolStripMenuItem.Image = Form1.btexpandmenusicon
+        Form1.HomepageToolStripMenuItem.Image = Form1.btselectoptionicon
+        Form1.LegalToolStripMenuItem.Image = Form1.btselectoptionicon
+        Form1.ManualToolStripMenuItem.Image = Form1.btselectoptionicon
+        Form1.ModeSelectionToolStripMenuItem.Image = Form1.btmaindropdownicon
+        Form1.PluginEditorToolStripMenuItem.Image = Form1.btselectoptionicon
+        Form1.QBDescFixToolStripMenuItem.Image = Form1.btselectoptionicon
+        Form1.ReadmeToolStripMenuItem.Image = Form1.btselectoptionicon
+        Form1.SoundDefPluginToolStripMenuItem.Image = Form1.btselectoptionicon
+        Form1.SupportToolStripMenuItem.Image = Form1.btselectoptionicon
+        Form1.UpdatesToolStripMenuItem.Image = Form1.btselectoptionicon
+        Form1.FoundationToolStripMenuItem.Image = Form1.btexpandmenusicon
+        Form1.BCFoundationToolStripMenuItem.Image = Form1.btselectoptionicon
+        Form1.NanoFX2FixToolStripMenuItem.Image = Form1.btselectoptionicon
+        Form2.Button1.BackgroundImage = Form1.btstaticbutton
+        Form2.Button2.BackgroundImage = Form1.btstaticbutton
+        Form2.Button3.BackgroundImage = Form1.btstaticbutton
+        Form2.Button4.BackgroundImage = Form1.btstaticbutton
+        Form2.Button5.BackgroundImage = Form1.btstaticbutton
+        Form2.Button6.BackgroundImage = Form1.btstaticbutton
+        Form3.Button1.BackgroundImage = Form1.btstaticbutton
+        Form3.Button2.BackgroundImage = Form1.btstaticbutton
+        Form3.Button3.BackgroundImage = Form1.btstaticbutton
+        Form3.Button4.BackgroundImage = Form1.btstaticbutton
+        Form3.Button5.BackgroundImage = Form1.btstaticbutton
+        Form3.Button6.BackgroundImage = Form1.btstaticbutton
+        Form4.Button1.BackgroundImage = Form1.btstaticbutton
+        Form4.Button10.BackgroundImage = Form1.btstaticbutton
+        Form4.Button11.BackgroundImage = Form1.btstaticbutton
+        Form4.Button12.BackgroundImage = Form1.btstaticbutton
+        Form4.Button13.BackgroundImage = Form1.btstaticbutton
+        Form4.Button14.BackgroundImage = Form1.btstaticbutton
+        Form4.Button15.BackgroundImage = Form1.btstaticbutton
+        Form4.Button2.BackgroundImage = Form1.btstaticbutton
+        Form4.Button3.BackgroundImage = Form1.btstaticbutton
+        Form4.Button4.BackgroundImage = Form1.btstaticbutton
+        Form4.Button5.BackgroundImage = Form1.btstaticbutton
+        Form4.Button6.BackgroundImage = Form1.btstaticbutton
+        Form4.Button7.BackgroundImage = Form1.btstaticbutton
+        Form4.Button8.BackgroundImage = Form1.btstaticbutton
+        Form4.Button9.BackgroundImage = Form1.btstaticbutton
+        Form5.Button1.BackgroundImage = Form1.btstaticbutton
+        Form5.Button2.BackgroundImage = Form1.btstaticbutton
+        Form5.Button3.BackgroundImage = Form1.btstaticbutton
+        Form5.Button4.BackgroundImage = Form1.btstaticbutton
+        Form5.Button5.BackgroundImage = Form1.btstaticbutton
+        Form5.Button6.BackgroundImage = Form1.btstaticbutton
+        Form1.bNoSwapImage = False
+    End Sub
+
+End Module
