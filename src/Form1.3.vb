@@ -8,8 +8,8 @@ Partial Public Class Form1
     ''' lngarr supplies message texts, message titles and the reset text of the game-folder field,
     ''' all read by index.
     ''' </summary>
-    Public lngarr As ArrayList
-    Public skinarrshort As ArrayList
+    Public lngarr As New ArrayList
+    Public skinarrshort As New ArrayList
 
     Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
     Friend WithEvents TextBox1 As System.Windows.Forms.TextBox

@@ -1,5 +1,21 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Form1
     Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'You can modify it using the Windows Form Designer.  
@@ -1821,4 +1837,86 @@ Partial Class Form1
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents Button5 As System.Windows.Forms.Button
+    Friend WithEvents Button6 As System.Windows.Forms.Button
+    Friend WithEvents Button7 As System.Windows.Forms.Button
+    Friend WithEvents Button8 As System.Windows.Forms.Button
+    Friend WithEvents Button9 As System.Windows.Forms.Button
+    Friend WithEvents Button10 As System.Windows.Forms.Button
+    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Command6 As System.Windows.Forms.Button
+    Friend WithEvents Command8 As System.Windows.Forms.Button
+    Friend WithEvents Command11 As System.Windows.Forms.Button
+    Friend WithEvents Command12 As System.Windows.Forms.Button
+    Friend WithEvents Command13 As System.Windows.Forms.Button
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents ListBox3 As System.Windows.Forms.ListBox
+    Friend WithEvents ListBox4 As System.Windows.Forms.ListBox
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents ModeSelectionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RichTextBox1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents Timer2 As System.Windows.Forms.Timer
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip2 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip3 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip4 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip5 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip6 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip7 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip8 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip9 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip10 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip11 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip12 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip13 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip14 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip15 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip16 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip17 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip18 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip19 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip20 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip21 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip22 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip23 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip24 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip25 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip26 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip27 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip28 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip29 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip30 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip31 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip32 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip33 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip34 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip35 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip36 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip37 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip38 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip39 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip40 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip41 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip42 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip43 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip44 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip45 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip46 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip47 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip48 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip49 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip50 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip51 As System.Windows.Forms.ToolTip
 End Class

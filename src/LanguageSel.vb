@@ -62,7 +62,7 @@ Module LanguageSel
         Form2.ListBox1.Items.Clear()
         Dim Fis As FileInfo 'Strip Everything that's after the dot
         For Each Fis In FileL
-            Dim Ff As String = Fis.ToString
+            Dim Ff As String = Fis.Name
             ' Trims one character at a time from the end until a dot is last, then the next
             ' statement drops the dot. For "English.lng" this goes English.ln, English.l,
             ' English., English. Only the text after the last dot is removed, so "my.lang.lng"
