@@ -50,9 +50,9 @@ Public Class Compression
         NbFiles += 1
         ReDim Preserve Files(NbFiles)
         If MappedFile = "" Then
-            ' If there is no backslash, LastIndexOf returns -1, so the whole path becomes the
+            ' If there is no path separator, LastIndexOf returns -1, so the whole path becomes the
             ' name.
-            MappedFile = PhysicalFile.Substring(PhysicalFile.LastIndexOf("\") + 1)
+            MappedFile = PhysicalFile.Substring(PhysicalFile.LastIndexOf(Path.DirectorySeparatorChar) + 1)
         End If
         Files(NbFiles).PhysicalFile = PhysicalFile
         Files(NbFiles).MappedFile = MappedFile
@@ -72,7 +72,7 @@ Public Class Compression
         For Each i In subFolders
             ' Each subfolder is mapped under its own name, after this folder's files have been
             ' added.
-            AddFolder(i, MappedPath + i.Substring(i.LastIndexOf("\") + 1))
+            AddFolder(i, MappedPath + i.Substring(i.LastIndexOf(Path.DirectorySeparatorChar) + 1))
         Next
     End Sub
 
@@ -243,9 +243,9 @@ Public Class Compression
             Form5.ProgressBar1.Value = 0
             ssdir = Folder
             ' Every segment but the last (the file name) becomes a folder. For example,
-            ' "a\b\c.txt" creates Folder\a\ and Folder\a\b\.
-            For j = 0 To sfichier.Split("\"c).Length - 2
-                ssdir += sfichier.Split("\"c)(j)
+            ' "a\b\c.txt" or "a/b/c.txt" creates Folder\a\ and Folder\a\b\.
+            For j = 0 To sfichier.Split("\"c, "/"c).Length - 2
+                ssdir += sfichier.Split("\"c, "/"c)(j)
                 If ssdir.EndsWith("\") = False Then ssdir += "\"
                 If Directory.Exists(ssdir) = False Then
                     Directory.CreateDirectory(ssdir)

@@ -1,7 +1,7 @@
 Imports System.Reflection
 ''' <summary>
 ''' Set sFolderAndName once, then read the parts from the read-only properties. Parsing uses sSlash
-''' and sPeriod, which default to "\" and ".".
+''' and sPeriod, which default to the system's path separator ("\" on Windows) and ".".
 ''' </summary>
 Public Class Filename
     ' This simple class demonstrates how to get various
@@ -16,7 +16,7 @@ Public Class Filename
     Private msExtWithPeriod As String
     Private msExtNoPeriod As String
     Private msPeriod As String = "."
-    Private msSlash As String = "\"
+    Private msSlash As String = IO.Path.DirectorySeparatorChar
 
     Sub New()
         Name = "cFilenameParse"

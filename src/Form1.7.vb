@@ -400,9 +400,9 @@ Partial Public Class Form1
             ' Example: "mod.Disabled" shows as "mod" and becomes "mod.py". Replace is
             ' case-sensitive and removes every ".Disabled" in the name, while GetFiles matches the
             ' pattern without regard to case, so "mod.disabled" would become "mod.disabled.py".
-            d = fi.ToString().Replace(".Disabled", "")
-            b = fi.DirectoryName & "\" & fi.ToString()
-            c = fi.DirectoryName & "\" & fi.ToString().Replace(".Disabled", "")
+            d = fi.Name.Replace(".Disabled", "")
+            b = fi.DirectoryName & "\" & fi.Name
+            c = fi.DirectoryName & "\" & fi.Name.Replace(".Disabled", "")
             ListBox1.Items.Add(d)
             ' Rename raises an error when the target .py already exists; nothing here catches it,
             ' so the loop stops and later files keep their .Disabled name.

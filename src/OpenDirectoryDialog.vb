@@ -3,7 +3,8 @@ Option Explicit On
 
 Imports System.Windows.Forms.Design
 ''' <summary>
-''' Inherits FolderNameEditor only to reach its protected nested FolderBrowser class.
+''' A folder editor whose dialog is a FolderBrowserDialog: FolderNameEditor's nested FolderBrowser
+''' is not implemented under Mono.
 ''' </summary>
 Public Class OpenDirectoryDialog
     Inherits FolderNameEditor
@@ -13,7 +14,7 @@ Public Class OpenDirectoryDialog
     ''' </summary>
     Private _Description As String = Form1.lngarr(7).ToString
     Private _Path As String = String.Empty
-    Private fb As New FolderNameEditor.FolderBrowser
+    Private fb As New FolderBrowserDialog
 
     Public Property Description() As String
         Get
@@ -34,12 +35,12 @@ Public Class OpenDirectoryDialog
         Dim dr As DialogResult
         With Me.fb
             .Description = _Description
-            .StartLocation = FolderNameEditor.FolderBrowserFolder.MyComputer
+            .RootFolder = Environment.SpecialFolder.MyComputer
             ' Any result other than OK clears Path, so a cancelled browse never leaves an earlier
             ' selection behind.
             dr = .ShowDialog
             If dr = Windows.Forms.DialogResult.OK Then
-                _Path = .DirectoryPath
+                _Path = .SelectedPath
             Else
                 _Path = String.Empty
             End If

@@ -101,16 +101,50 @@ Public Module Harness
 
     ''' <summary>Raises a protected On... event method of a control, as its user would.</summary>
     Public Sub Raise(c As Control, method As String, Optional e As EventArgs = Nothing)
-        Dim m = GetType(Control).GetMethods(Hidden).First(Function(x) x.Name = method AndAlso x.GetParameters().Length = 1)
-        If c.GetType().GetMethod(method, Hidden, Nothing, {m.GetParameters()(0).ParameterType}, Nothing) IsNot Nothing Then
-            m = c.GetType().GetMethod(method, Hidden, Nothing, {m.GetParameters()(0).ParameterType}, Nothing)
-        End If
-        m.Invoke(c, {If(e, EventArgs.Empty)})
+        GetType(Control).GetMethods(Hidden).First(Function(m) m.Name = method AndAlso m.GetParameters().Length = 1).Invoke(c, {If(e, EventArgs.Empty)})
     End Sub
 
     Public Sub ClickOn(c As Control)
         Raise(c, "OnClick")
     End Sub
+
+    ''' <summary>Starts the program as a process of its own, on this display.</summary>
+    Public Function StartOwnProcess(arguments As String) As Process
+        Dim start As New ProcessStartInfo("mono", """" & ProgramFile("ZalneRex.exe") & """ " & arguments) With {
+            .UseShellExecute = False, .WorkingDirectory = ProgramDir, .RedirectStandardError = True}
+        start.EnvironmentVariables("MONO_IOMAP") = "all"
+        Dim program = Process.Start(start)
+        program.BeginErrorReadLine()
+        Return program
+    End Function
+
+    Public Function Xdotool(arguments As String) As String
+        Dim start As New ProcessStartInfo("xdotool", arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Using tool = Process.Start(start)
+            Dim output = tool.StandardOutput.ReadToEnd()
+            tool.WaitForExit()
+            Return output.Trim()
+        End Using
+    End Function
+
+    ''' <summary>The visible window of that title, waiting up to 20 seconds for it while program runs.</summary>
+    Public Function FindWindow(program As Process, title As String) As String
+        Dim stopAt = DateTime.Now.AddSeconds(20)
+        Do Until program.HasExited OrElse DateTime.Now > stopAt
+            Dim found = Xdotool("search --onlyvisible --name ""^" & title & "$""")
+            If found <> "" Then Return found.Split(ControlChars.Lf)(0)
+            Thread.Sleep(200)
+        Loop
+        Return Nothing
+    End Function
+
+    ''' <summary>Presses Enter on the message box of that title, as a person would.</summary>
+    Public Function AnswerWindow(program As Process, title As String) As Boolean
+        Dim window = FindWindow(program, title)
+        If window Is Nothing Then Return False
+        Xdotool("windowfocus --sync " & window & " key Return")
+        Return True
+    End Function
 
     Private Sub AnswerDialogs(sender As Object, e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
@@ -132,8 +166,7 @@ Public Module Harness
                     f.Controls.OfType(Of ComboBox)().First(Function(x) x.DropDownStyle = ComboBoxStyle.DropDown).Text = pick
                     buttons.First(Function(x) x.Text = "Open" OrElse x.Text = "Save").PerformClick()
                 Else
-                    Dim tree = f.Controls.OfType(Of TreeView)().First()
-                    tree.GetType().GetProperty("SelectedPath", Hidden Or BindingFlags.Public).SetValue(tree, pick)
+                    DirectCast(owner, FolderBrowserDialog).SelectedPath = pick
                     buttons.First(Function(x) x.Text = "OK").PerformClick()
                 End If
             End If
