@@ -146,29 +146,34 @@ Public Module Harness
         Return True
     End Function
 
+    ''' <summary>Clicks after this tick, so a dialog that the click opens gets answered too.</summary>
+    Private Sub Press(b As Button)
+        b.BeginInvoke(New Action(AddressOf b.PerformClick))
+    End Sub
+
     Private Sub AnswerDialogs(sender As Object, e As EventArgs)
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If Not f.Visible OrElse f.Tag IsNot Nothing Then Continue For
-            If f.GetType().Name = "MessageBoxForm" Then
-                f.Tag = "answered"
-                Shown.Add(f.Text & ": " & f.GetType().GetField("msgbox_text", Hidden).GetValue(f))
-                Dim want As String = If(Answers.Count > 0, Answers.Dequeue(), Nothing)
-                Dim b = f.Controls.OfType(Of Button)().First(Function(x) want Is Nothing OrElse x.Text = want)
-                b.PerformClick()
-            ElseIf f.GetType().Name = "DialogForm" Then
-                f.Tag = "answered"
-                Dim owner = f.GetType().GetField("owner", Hidden).GetValue(f)
-                Dim pick As String = If(Picks.Count > 0, Picks.Dequeue(), Nothing)
-                Dim buttons = f.Controls.OfType(Of Button)()
-                If pick Is Nothing Then
-                    buttons.First(Function(x) x.Text = "Cancel").PerformClick()
-                ElseIf TypeOf owner Is FileDialog Then
-                    f.Controls.OfType(Of ComboBox)().First(Function(x) x.DropDownStyle = ComboBoxStyle.DropDown).Text = pick
-                    buttons.First(Function(x) x.Text = "Open" OrElse x.Text = "Save").PerformClick()
-                Else
-                    DirectCast(owner, FolderBrowserDialog).SelectedPath = pick
-                    buttons.First(Function(x) x.Text = "OK").PerformClick()
-                End If
+        Dim waiting = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible AndAlso f.Tag Is Nothing).ToList()
+        Dim box = waiting.FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
+        If box IsNot Nothing Then
+            box.Tag = "answered"
+            Shown.Add(box.Text & ": " & box.GetType().GetField("msgbox_text", Hidden).GetValue(box))
+            Dim want As String = If(Answers.Count > 0, Answers.Dequeue(), Nothing)
+            Press(box.Controls.OfType(Of Button)().First(Function(x) want Is Nothing OrElse x.Text = want))
+            Return
+        End If
+        For Each f In waiting.Where(Function(x) x.GetType().Name = "DialogForm")
+            f.Tag = "answered"
+            Dim owner = f.GetType().GetField("owner", Hidden).GetValue(f)
+            Dim pick As String = If(Picks.Count > 0, Picks.Dequeue(), Nothing)
+            Dim buttons = f.Controls.OfType(Of Button)()
+            If pick Is Nothing Then
+                Press(buttons.First(Function(x) x.Text = "Cancel"))
+            ElseIf TypeOf owner Is FileDialog Then
+                f.Controls.OfType(Of ComboBox)().First(Function(x) x.DropDownStyle = ComboBoxStyle.DropDown).Text = pick
+                Press(buttons.First(Function(x) x.Text = "Open" OrElse x.Text = "Save"))
+            Else
+                DirectCast(owner, FolderBrowserDialog).SelectedPath = pick
+                Press(buttons.First(Function(x) x.Text = "OK"))
             End If
         Next
     End Sub
