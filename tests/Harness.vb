@@ -30,6 +30,17 @@ Public Module Harness
         Return Path.Combine(ProgramDir, name)
     End Function
 
+    Public Function ProgramLines(name As String) As String()
+        Return File.ReadAllLines(ProgramFile(name))
+    End Function
+
+    ''' <summary>Writes the three settings files as a first start leaves them, so a start shows no reset message.</summary>
+    Public Sub WriteDefaultSettings()
+        File.WriteAllLines(ProgramFile("settings.ini"), {"False", "False", "False", "False", "False", "Default", "No"})
+        File.WriteAllLines(ProgramFile("parameters.cfg"), {"Default", "Nothing"})
+        File.WriteAllLines(ProgramFile("options.ini"), {"False", "Default", "None", "BCSMC", "English", "Default"})
+    End Sub
+
     ''' <summary>Removes what earlier runs left beside the program, for a first start.</summary>
     Public Sub ResetProgramFiles()
         For Each name In {"settings.ini", "parameters.cfg", "options.ini"}

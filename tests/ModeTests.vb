@@ -43,9 +43,7 @@ Public Class ModeTests
     <Fact>
     Public Sub ExitFadesOutAndEndsTheProgram()
         ResetProgramFiles()
-        File.WriteAllLines(ProgramFile("settings.ini"), {"False", "False", "False", "False", "False", "Default", "No"})
-        File.WriteAllLines(ProgramFile("parameters.cfg"), {"Default", "Nothing"})
-        File.WriteAllLines(ProgramFile("options.ini"), {"False", "Default", "None", "BCSMC", "English", "Default"})
+        WriteDefaultSettings()
         Using program = StartOwnProcess("")
             Try
                 Assert.True(AnswerWindow(program, "Skins"))

@@ -1,9 +1,5 @@
 ''' <summary>The extra-option boxes and the three settings files read at start.</summary>
 Public Class SettingsTests
-    Private Shared Function Lines(name As String) As String()
-        Return File.ReadAllLines(ProgramFile(name))
-    End Function
-
     <Fact>
     Public Sub OptionBoxesShowTheirFieldsAndComeBackAtTheNextStart()
         ResetProgramFiles()
@@ -19,7 +15,7 @@ Public Class SettingsTests
                        ClickOn(main.CheckBox1)
                        Assert.Equal(0.85, main.Opacity, 2)
                        Assert.Equal(0.85, Forms.Form2.Opacity, 2)
-                       Assert.Equal({"True", "False", "False", "False", "True", "Default", "No"}, Lines("settings.ini"))
+                       Assert.Equal({"True", "False", "False", "False", "True", "Default", "No"}, ProgramLines("settings.ini"))
                    End Sub)
         OnUiThread(Sub()
                        Dim main = StartProgram()
@@ -47,9 +43,9 @@ Public Class SettingsTests
                        Assert.Contains("Unpacker Settings: parameters.cfg was damaged and has been written again with the default settings.", Shown)
                        Assert.Contains("Game Folder: The game folder must be an existing folder that holds stbc.exe.", Shown)
                        Assert.Equal("English", Forms.Form2.ListBox1.SelectedItem)
-                       Assert.Equal({"True", "True", "False", "False", "False", "Default", "Yes"}, Lines("settings.ini"))
-                       Assert.Equal({"Default", "Nothing"}, Lines("parameters.cfg"))
-                       Assert.Equal({"False", "Default", "None", "BCSMC", "English", "Default"}, Lines("options.ini"))
+                       Assert.Equal({"True", "True", "False", "False", "False", "Default", "Yes"}, ProgramLines("settings.ini"))
+                       Assert.Equal({"Default", "Nothing"}, ProgramLines("parameters.cfg"))
+                       Assert.Equal({"False", "Default", "None", "BCSMC", "English", "Default"}, ProgramLines("options.ini"))
                        Assert.Equal(main.lngarr(96), Forms.Form5.TextBox1.Text)
                    End Sub)
         File.WriteAllText(Path.Combine(game, "stbc.exe"), "")

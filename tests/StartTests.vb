@@ -1,8 +1,4 @@
 Public Class StartTests
-    Private Shared Function Lines(name As String) As String()
-        Return File.ReadAllLines(ProgramFile(name))
-    End Function
-
     <Fact>
     Public Sub FirstStartWritesTheDefaultsAndShowsBcsmcMode()
         OnUiThread(Sub()
@@ -10,9 +6,9 @@ Public Class StartTests
                        Dim main = StartProgram()
                        Assert.Equal("BCSMC v5.6", main.Text)
                        Assert.Equal("English", Forms.Form2.ListBox1.SelectedItem)
-                       Assert.Equal({"False", "False", "False", "False", "False", "Default", "No"}, Lines("settings.ini"))
-                       Assert.Equal({"Default", "Nothing"}, Lines("parameters.cfg"))
-                       Assert.Equal({"False", "Default", "None", "BCSMC", "English", "Default"}, Lines("options.ini"))
+                       Assert.Equal({"False", "False", "False", "False", "False", "Default", "No"}, ProgramLines("settings.ini"))
+                       Assert.Equal({"Default", "Nothing"}, ProgramLines("parameters.cfg"))
+                       Assert.Equal({"False", "Default", "None", "BCSMC", "English", "Default"}, ProgramLines("options.ini"))
                        Assert.Contains("Options: options.ini was not found and has been created with the default options.", Shown)
                        Assert.Equal("Mode: BCSMC", main.ModeSelectionToolStripMenuItem.Text)
                        Assert.True(Forms.Form2.RadioButton3.Checked)

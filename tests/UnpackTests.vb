@@ -5,9 +5,7 @@ Public Class UnpackTests
     <Fact>
     Public Sub AnArchiveOnTheCommandLineIsUnpackedIntoTheUnpackFolder()
         ResetProgramFiles()
-        File.WriteAllLines(ProgramFile("settings.ini"), {"False", "False", "False", "False", "False", "Default", "No"})
-        File.WriteAllLines(ProgramFile("parameters.cfg"), {"Default", "Nothing"})
-        File.WriteAllLines(ProgramFile("options.ini"), {"False", "Default", "None", "BCSMC", "English", "Default"})
+        WriteDefaultSettings()
         Dim folder = ProgramFile("my mods")
         Directory.CreateDirectory(folder)
         Dim archive = Path.Combine(folder, "mod.zip")
