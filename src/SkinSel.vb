@@ -190,10 +190,10 @@ Module SkinSel
 
 
         path = Form1.ThemeSelection
-        ' Trims back to the last backslash to get the theme folder, e.g.
-        ' "skins\Blue\bcsmcskin.ini" becomes "skins\Blue\". ThemeSelection must contain a
-        ' backslash. Without one, the path shrinks to empty and Remove(-1) throws.
-        Do While path.EndsWith("\") = False
+        ' Trims back to the last separator of the system to get the theme folder, e.g.
+        ' "skins\Blue\bcsmcskin.ini" becomes "skins\Blue\". ThemeSelection must contain one.
+        ' Without one, the path shrinks to empty and Remove(-1) throws.
+        Do While path.EndsWith(IO.Path.DirectorySeparatorChar) = False
 
             path = path.Remove(path.Length - 1, 1)
 
@@ -212,9 +212,7 @@ Module SkinSel
 
 
                 str = str.Replace("preview=", "")
-                ' path already ends in a backslash, so this joins with a doubled separator, which
-                ' Windows path handling accepts.
-                Dim pth As String = AppPath() & "\" & path & "\" & str
+                Dim pth As String = IO.Path.Combine(AppPath(), path, str)
                 Dim img As New Bitmap(pth)
                 Form1.btpreview = img
             ElseIf temp.StartsWith("background=") = True Then
@@ -222,7 +220,7 @@ Module SkinSel
 
 
                 str = str.Replace("background=", "")
-                Dim pth As String = AppPath() & "\" & path & "\" & str
+                Dim pth As String = IO.Path.Combine(AppPath(), path, str)
                 Dim img As New Bitmap(pth)
 
                 Form1.btbackground = img
@@ -231,7 +229,7 @@ Module SkinSel
 
 
                 str = str.Replace("staticbutton=", "")
-                Dim pth As String = AppPath() & "\" & path & "\" & str
+                Dim pth As String = IO.Path.Combine(AppPath(), path, str)
                 Dim img As New Bitmap(pth)
 
                 Form1.btstaticbutton = img
@@ -239,7 +237,7 @@ Module SkinSel
                 Dim str As String = temp
 
                 str = str.Replace("buttonhover=", "")
-                Dim pth As String = AppPath() & "\" & path & "\" & str
+                Dim pth As String = IO.Path.Combine(AppPath(), path, str)
                 Dim img As New Bitmap(pth)
 
                 Form1.btbuttonhover = img
@@ -248,7 +246,7 @@ Module SkinSel
 
 
                 str = str.Replace("maindropdownicon=", "")
-                Dim pth As String = AppPath() & "\" & path & "\" & str
+                Dim pth As String = IO.Path.Combine(AppPath(), path, str)
                 Dim img As New Bitmap(pth)
 
                 Form1.btmaindropdownicon = img
@@ -258,7 +256,7 @@ Module SkinSel
 
 
                 str = str.Replace("expandmenusicon=", "")
-                Dim pth As String = AppPath() & "\" & path & "\" & str
+                Dim pth As String = IO.Path.Combine(AppPath(), path, str)
                 Dim img As New Bitmap(pth)
 
                 Form1.btexpandmenusicon = img
@@ -267,7 +265,7 @@ Module SkinSel
 
 
                 str = str.Replace("selectoptionicon=", "")
-                Dim pth As String = AppPath() & "\" & path & "\" & str
+                Dim pth As String = IO.Path.Combine(AppPath(), path, str)
                 Dim img As New Bitmap(pth)
 
                 Form1.btselectoptionicon = img
@@ -276,7 +274,7 @@ Module SkinSel
 
 
                 str = str.Replace("exitbcsmcicon=", "")
-                Dim pth As String = AppPath() & "\" & path & "\" & str
+                Dim pth As String = IO.Path.Combine(AppPath(), path, str)
                 Dim img As New Bitmap(pth)
 
                 Form1.btexitbcsmcicon = img

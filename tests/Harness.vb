@@ -46,7 +46,7 @@ Public Module Harness
         For Each name In {"settings.ini", "parameters.cfg", "options.ini"}
             File.Delete(ProgramFile(name))
         Next
-        For Each name In {"scripts", "unpacked"}
+        For Each name In {"scripts", "unpacked", "skins"}
             If Directory.Exists(ProgramFile(name)) Then Directory.Delete(ProgramFile(name), True)
         Next
     End Sub

@@ -24,6 +24,34 @@ Public Class MenuTests
     End Sub
 
     <Fact>
+    Public Sub ASkinChosenInTheOptionsLoadsAtTheNextStart()
+        ResetProgramFiles()
+        Dim skin = ProgramFile(Path.Combine("skins", "Blue"))
+        Directory.CreateDirectory(skin)
+        Dim keys = {"preview", "background", "staticbutton", "buttonhover", "maindropdownicon", "expandmenusicon", "selectoptionicon", "exitbcsmcicon"}
+        For i = 0 To keys.Length - 1
+            Using image As New Bitmap(2, 2)
+                image.SetPixel(0, 0, Color.FromArgb(255, 20 * i, 0, 0))
+                image.Save(Path.Combine(skin, keys(i) & ".png"), Imaging.ImageFormat.Png)
+            End Using
+        Next
+        File.WriteAllLines(Path.Combine(skin, "bcsmcskin.ini"), {"skinname=Blue"}.Concat(keys.Select(Function(k) k & "=" & k & ".png")))
+        OnUiThread(Sub()
+                       StartProgram()
+                       Forms.Form2.ListBox2.SelectedItem = "Blue"
+                       ClickOn(Forms.Form2.Button4)
+                   End Sub)
+        OnUiThread(Sub()
+                       Dim main = StartProgram()
+                       Assert.Equal(Color.FromArgb(255, 20, 0, 0), DirectCast(main.BackgroundImage, Bitmap).GetPixel(0, 0))
+                       Assert.Equal(Color.FromArgb(255, 40, 0, 0), Colour(main.Command2))
+                       Raise(main.Command2, "OnMouseHover")
+                       Assert.Equal(Color.FromArgb(255, 60, 0, 0), Colour(main.Command2))
+                       Assert.Equal(Color.FromArgb(255, 0, 0, 0), DirectCast(Forms.Form2.PictureBox1.Image, Bitmap).GetPixel(0, 0))
+                   End Sub)
+    End Sub
+
+    <Fact>
     Public Sub OpenedFormsFadeInAndHideOnClose()
         OnUiThread(Sub()
                        ResetProgramFiles()
