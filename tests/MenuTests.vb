@@ -168,8 +168,18 @@ Public Class MenuTests
                        Assert.Equal("Legal: " & main.lngarr(164), Shown.Last())
                        main.UpdatesToolStripMenuItem.PerformClick()
                        Assert.Equal("Updates: " & main.lngarr(174), Shown.Last())
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AboutShowsTheVersionAndTheDescription()
+        OnUiThread(Sub()
+                       ResetProgramFiles()
+                       Dim main = StartProgram()
                        main.AboutToolStripMenuItem.PerformClick()
                        Assert.True(Forms.AboutBox1.Visible)
+                       Assert.Equal("Version 5.6.0.0", Forms.AboutBox1.LabelVersion.Text)
+                       Assert.StartsWith("Writes ship menu plugin scripts (.py)", Forms.AboutBox1.TextBoxDescription.Text)
                    End Sub)
     End Sub
 End Class
