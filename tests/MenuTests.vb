@@ -43,7 +43,7 @@ Public Class MenuTests
                    End Sub)
         OnUiThread(Sub()
                        Dim main = StartProgram()
-                       Assert.Equal(Color.FromArgb(255, 20, 0, 0), DirectCast(main.BackgroundImage, Bitmap).GetPixel(0, 0))
+                       Assert.Equal(Color.FromArgb(255, 20, 0, 0), Colour(main))
                        Assert.Equal(Color.FromArgb(255, 40, 0, 0), Colour(main.Command2))
                        Raise(main.Command2, "OnMouseHover")
                        Assert.Equal(Color.FromArgb(255, 60, 0, 0), Colour(main.Command2))
