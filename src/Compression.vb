@@ -144,7 +144,10 @@ Public Class Compression
                     Form5.ProgressBar1.Value = bytesRead \ Diviseur
                 Loop
             Catch ex As Exception
-                ' A failure stops the whole archive; files after this one are not added.
+                ' A failure stops the whole archive; files after this one are not added. The file
+                ' and the archive are closed, so neither stays locked.
+                FIN.Close()
+                zipStream.Close()
                 MsgBox(Form1.lngarr(9).ToString(), MsgBoxStyle.Critical, Form1.lngarr(8).ToString())
                 Exit Sub
             End Try
@@ -185,6 +188,7 @@ Public Class Compression
         Try
             zipEn = zipf.GetNextEntry()
         Catch ex As Exception
+            zipf.Close()
             MsgBox(Form1.lngarr(11).ToString(), MsgBoxStyle.Critical, Form1.lngarr(10).ToString())
             Exit Sub
         End Try
@@ -259,6 +263,7 @@ Public Class Compression
                     File.SetAttributes(Folder + sfichier, FileAttributes.Normal)
                     File.Delete(Folder + sfichier)
                 Catch ex As Exception
+                    zipf.Close()
                     MsgBox(Form1.lngarr(9).ToString(), MsgBoxStyle.Critical, Form1.lngarr(8).ToString())
                     Exit Sub
                 End Try

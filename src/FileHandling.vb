@@ -27,6 +27,14 @@ Module FileHandling
         sw.Close()
     End Sub
 
+    ''' <summary>
+    ''' Text to write between single quotes in a plugin script: backslashes and quotes in it are
+    ''' escaped, so they cannot end the Python string early.
+    ''' </summary>
+    Public Function PythonText(ByVal sText As String) As String
+        Return sText.Replace("\", "\\").Replace("'", "\'")
+    End Function
+
     Public Function FileExists(ByVal sFile As String) As Boolean
         Return IO.File.Exists(ShipsFolder() & sFile)
     End Function

@@ -376,8 +376,9 @@ Partial Public Class Form1
             ' count the lines
             intCounter = 0
             ' Lines are counted before anything is applied, so a file of the wrong length changes
-            ' no control. Only exactly 7 lines is accepted, and an empty file counts 0.
-            Do While objFile.Peek <> -1
+            ' no control. Only exactly 7 lines is accepted, and an empty file, or one that could
+            ' not be opened, counts 0.
+            Do While objFile IsNot Nothing AndAlso objFile.Peek <> -1
                 line = objFile.ReadLine()
                 intCounter += 1
             Loop
@@ -415,11 +416,12 @@ Partial Public Class Form1
                             ' only to read, so rewriting it with this reader open would fail.
                             .Close()
                             Form2.TextBox1.Text = AppPath() & "\scripts\Custom\Ships\"
-                            ' The rewrite always goes to settings.ini, whatever Filename was. The
-                            ' reload ends only once SaveSettings writes a file that passes these
-                            ' checks; until then GetSettings keeps calling itself.
+                            ' The rewrite always goes to settings.ini, whatever Filename was. It is
+                            ' read again only when the rewrite worked, so a file that cannot be
+                            ' written keeps the defaults set here.
+                            Err.Clear()
                             SaveSettings(AppPath() & "\settings.ini")
-                            GetSettings(AppPath() & "\settings.ini")
+                            If Err.Number = 0 Then GetSettings(AppPath() & "\settings.ini")
                             MsgBox(lngarr(93).ToString, _
                         MsgBoxStyle.Critical, lngarr(92).ToString)
                             Exit Sub
@@ -438,8 +440,9 @@ Partial Public Class Form1
                 End With
             Else
                 Form2.TextBox1.Text = AppPath() & "\scripts\Custom\Ships\"
+                Err.Clear()
                 SaveSettings(AppPath() & "\settings.ini")
-                GetSettings(AppPath() & "\settings.ini")
+                If Err.Number = 0 Then GetSettings(AppPath() & "\settings.ini")
                 ' The message comes after the reload, so any message raised during the reload
                 ' appears first.
                 MsgBox(lngarr(102).ToString, _
@@ -449,8 +452,9 @@ Partial Public Class Form1
 
         Else
             Form2.TextBox1.Text = AppPath() & "\scripts\Custom\Ships\"
+            Err.Clear()
             SaveSettings(AppPath() & "\settings.ini")
-            GetSettings(AppPath() & "\settings.ini")
+            If Err.Number = 0 Then GetSettings(AppPath() & "\settings.ini")
             MsgBox(lngarr(103).ToString, _
             MsgBoxStyle.Critical, lngarr(101).ToString)
         End If
@@ -465,7 +469,7 @@ Partial Public Class Form1
             intCounter = 0
             ' Only a file of exactly 2 lines is used. Just the first line, the unpack folder, is
             ' read here; the second is left unread.
-            Do While objFile.Peek <> -1
+            Do While objFile IsNot Nothing AndAlso objFile.Peek <> -1
                 line = objFile.ReadLine()
                 intCounter += 1
             Loop
@@ -483,12 +487,13 @@ Partial Public Class Form1
                         ' replaced by the default unpacked folder.
                         Form3.TextBox1.Text = line
                         If Not IO.Directory.Exists(Form3.TextBox1.Text) Then
-                            ' Closed so parameters.cfg can be rewritten. The reload ends only once
-                            ' SaveSettings2 writes a file that passes these checks.
+                            ' Closed so parameters.cfg can be rewritten. It is read again only when
+                            ' the rewrite worked.
                             objFile.Close()
                             Form3.TextBox1.Text = AppPath() & "\unpacked\"
+                            Err.Clear()
                             SaveSettings2()
-                            GetSettings2()
+                            If Err.Number = 0 Then GetSettings2()
                             MsgBox(lngarr(95).ToString, _
                     MsgBoxStyle.Critical, lngarr(94).ToString)
                             Exit Sub
@@ -498,8 +503,9 @@ Partial Public Class Form1
                 End With
             Else
                 Form3.TextBox1.Text = AppPath() & "\unpacked\"
+                Err.Clear()
                 SaveSettings2()
-                GetSettings2()
+                If Err.Number = 0 Then GetSettings2()
                 MsgBox(lngarr(105).ToString, _
                     MsgBoxStyle.Critical, lngarr(104).ToString)
                 Exit Sub
@@ -507,8 +513,9 @@ Partial Public Class Form1
 
         Else
             Form3.TextBox1.Text = AppPath() & "\unpacked\"
+            Err.Clear()
             SaveSettings2()
-            GetSettings2()
+            If Err.Number = 0 Then GetSettings2()
             MsgBox(lngarr(106).ToString, _
                     MsgBoxStyle.Critical, lngarr(104).ToString)
         End If

@@ -25,7 +25,7 @@ Partial Public Class Form1
         If File.Exists(AppPath() & "\" & "options.ini") = True Then
             Dim objReader As StreamReader
             objReader = File.OpenText(AppPath() & "\" & "options.ini")
-            While objReader.Peek() <> -1
+            While objReader IsNot Nothing AndAlso objReader.Peek() <> -1
                 Line = objReader.ReadLine()
                 intCounter = intCounter + 1
             End While
@@ -93,11 +93,11 @@ Partial Public Class Form1
                             ' this reader no longer holds the file open.
                             objReader.Close()
                             Form4.TextBox1.Text = AppPath() & "\scripts\Custom\Autoload\"
+                            Err.Clear()
                             Call SaveSettings3()
-                            ' After a failed check, the defaults are saved and the method calls
-                            ' itself again. This recursion ends only when the rewritten file
-                            ' passes every check here.
-                            Call GetSettings3()
+                            ' After a failed check, the defaults are saved and, when that worked,
+                            ' the method calls itself again to read them.
+                            If Err.Number = 0 Then Call GetSettings3()
                             MsgBox(lngarr.Item(100).ToString, MsgBoxStyle.Critical, lngarr.Item(99).ToString)
                             Exit Sub
                         End If
@@ -111,8 +111,9 @@ Partial Public Class Form1
                         If Directory.Exists(Form5.TextBox1.Text) = False Or Not File.Exists(Form5.TextBox1.Text & "\stbc.exe") Then
                             objReader.Close()
                             Form5.TextBox1.Text = lngarr.Item(96).ToString
+                            Err.Clear()
                             Call SaveSettings3()
-                            Call GetSettings3()
+                            If Err.Number = 0 Then Call GetSettings3()
                             MsgBox(lngarr.Item(98).ToString, MsgBoxStyle.Critical, lngarr.Item(97).ToString)
                             Exit Sub
                         End If
@@ -124,15 +125,17 @@ Partial Public Class Form1
                 ' A line count other than six rewrites options.ini with defaults, reloads it, and
                 ' warns the user.
                 Form4.TextBox1.Text = AppPath() & "\scripts\Custom\Autoload\"
+                Err.Clear()
                 Call SaveSettings3()
-                Call GetSettings3()
+                If Err.Number = 0 Then Call GetSettings3()
                 MsgBox(lngarr.Item(108).ToString, MsgBoxStyle.Critical, lngarr.Item(107).ToString)
             End If
         Else
             ' A missing options.ini is created from defaults, reloaded, and reported to the user.
             Form4.TextBox1.Text = AppPath() & "\scripts\Custom\Autoload\"
+            Err.Clear()
             Call SaveSettings3()
-            Call GetSettings3()
+            If Err.Number = 0 Then Call GetSettings3()
             MsgBox(lngarr.Item(109).ToString, MsgBoxStyle.Critical, lngarr.Item(107).ToString)
         End If
     End Sub

@@ -78,12 +78,12 @@ Partial Public Class Form1
                     SaveText("", Text1.Text & ".py")
                     SaveText("", Text1.Text & ".py")
 
-                    ' Field values are placed between single quotes in the Python source, so they
-                    ' must not contain a single quote, which would end the string. abbrev and
-                    ' shipFile both take Text17.
+                    ' Field values are placed between single quotes in the Python source, so a
+                    ' single quote would end the string; the icon name, ship name and description
+                    ' are escaped by PythonText. abbrev and shipFile both take Text17.
                     SaveText("abbrev = '" & Text17.Text & "'", Text1.Text & ".py")
-                    SaveText("iconName = '" & Text2.Text & "'", Text1.Text & ".py")
-                    SaveText("longName = '" & Text3.Text & "'", Text1.Text & ".py")
+                    SaveText("iconName = '" & PythonText(Text2.Text) & "'", Text1.Text & ".py")
+                    SaveText("longName = '" & PythonText(Text3.Text) & "'", Text1.Text & ".py")
                     SaveText("shipFile = '" & Text17.Text & "'", Text1.Text & ".py")
                     ' species is always App.SPECIES_GALAXY, whatever the form holds.
                     SaveText("species = App.SPECIES_GALAXY", Text1.Text & ".py")
@@ -120,7 +120,7 @@ Partial Public Class Form1
                         SaveText("# Foundation.ShipDef." & Text17.Text & ".fCruiseWarp", Text1.Text & ".py")
                         ' The description is also single-quoted, so Text5 must fit on one line and
                         ' hold no single quote.
-                        SaveText("Foundation.ShipDef." & Text17.Text & ".desc = '" & Text5.Text & "'", Text1.Text & ".py")
+                        SaveText("Foundation.ShipDef." & Text17.Text & ".desc = '" & PythonText(Text5.Text) & "'", Text1.Text & ".py")
                     ElseIf Text4.Text = "Fed Ships" Then
                         SaveText("menuGroup = '" & Text4.Text & "'", Text1.Text & ".py")
                         SaveText("playerMenuGroup = '" & Text4.Text & "'", Text1.Text & ".py")
@@ -149,7 +149,7 @@ Partial Public Class Form1
                             ' 0.0 is added so an entry of 6 yields 6.0.
                             SaveText("Foundation.ShipDef." & Text17.Text & ".fCruiseWarp = " & Text8.Text & " + 0.0   # 0.0 makes sure that the number is a decimal number", Text1.Text & ".py")
                         End If
-                        SaveText("Foundation.ShipDef." & Text17.Text & ".desc = '" & Text5.Text & "'", Text1.Text & ".py")
+                        SaveText("Foundation.ShipDef." & Text17.Text & ".desc = '" & PythonText(Text5.Text) & "'", Text1.Text & ".py")
                     ElseIf Text4.Text = "Card Ships" Then
                         SaveText("menuGroup = '" & Text4.Text & "'", Text1.Text & ".py")
                         SaveText("playerMenuGroup = '" & Text4.Text & "'", Text1.Text & ".py")
@@ -172,7 +172,7 @@ Partial Public Class Form1
                         Else
                             SaveText("Foundation.ShipDef." & Text17.Text & ".fCruiseWarp = " & Text8.Text & " + 0.0   # 0.0 makes sure that the number is a decimal number", Text1.Text & ".py")
                         End If
-                        SaveText("Foundation.ShipDef." & Text17.Text & ".desc = '" & Text5.Text & "'", Text1.Text & ".py")
+                        SaveText("Foundation.ShipDef." & Text17.Text & ".desc = '" & PythonText(Text5.Text) & "'", Text1.Text & ".py")
                     ElseIf Text4.Text = "Klingon Ships" Then
                         SaveText("menuGroup = '" & Text4.Text & "'", Text1.Text & ".py")
                         SaveText("playerMenuGroup = '" & Text4.Text & "'", Text1.Text & ".py")
@@ -195,7 +195,7 @@ Partial Public Class Form1
                         Else
                             SaveText("Foundation.ShipDef." & Text17.Text & ".fCruiseWarp = " & Text8.Text & " + 0.0   # 0.0 makes sure that the number is a decimal number", Text1.Text & ".py")
                         End If
-                        SaveText("Foundation.ShipDef." & Text17.Text & ".desc = '" & Text5.Text & "'", Text1.Text & ".py")
+                        SaveText("Foundation.ShipDef." & Text17.Text & ".desc = '" & PythonText(Text5.Text) & "'", Text1.Text & ".py")
                     ElseIf Text4.Text = "Ferengi Ships" Then
                         SaveText("menuGroup = '" & Text4.Text & "'", Text1.Text & ".py")
                         SaveText("playerMenuGroup = '" & Text4.Text & "'", Text1.Text & ".py")
@@ -218,7 +218,7 @@ Partial Public Class Form1
                         Else
                             SaveText("Foundation.ShipDef." & Text17.Text & ".fCruiseWarp = " & Text8.Text & " + 0.0   # 0.0 makes sure that the number is a decimal number", Text1.Text & ".py")
                         End If
-                        SaveText("Foundation.ShipDef." & Text17.Text & ".desc = '" & Text5.Text & "'", Text1.Text & ".py")
+                        SaveText("Foundation.ShipDef." & Text17.Text & ".desc = '" & PythonText(Text5.Text) & "'", Text1.Text & ".py")
                     ElseIf Text4.Text = "Kessok Ships" Then
                         SaveText("menuGroup = '" & Text4.Text & "'", Text1.Text & ".py")
                         SaveText("playerMenuGroup = '" & Text4.Text & "'", Text1.Text & ".py")
@@ -241,7 +241,7 @@ Partial Public Class Form1
                         Else
                             SaveText("Foundation.ShipDef." & Text17.Text & ".fCruiseWarp = " & Text8.Text & " + 0.0   # 0.0 makes sure that the number is a decimal number", Text1.Text & ".py")
                         End If
-                        SaveText("Foundation.ShipDef." & Text17.Text & ".desc = '" & Text5.Text & "'", Text1.Text & ".py")
+                        SaveText("Foundation.ShipDef." & Text17.Text & ".desc = '" & PythonText(Text5.Text) & "'", Text1.Text & ".py")
                     ElseIf Text4.Text = "Romulan Ships" Then
                         SaveText("menuGroup = '" & Text4.Text & "'", Text1.Text & ".py")
                         SaveText("playerMenuGroup = '" & Text4.Text & "'", Text1.Text & ".py")
@@ -264,7 +264,7 @@ Partial Public Class Form1
                         Else
                             SaveText("Foundation.ShipDef." & Text17.Text & ".fCruiseWarp = " & Text8.Text & " + 0.0   # 0.0 makes sure that the number is a decimal number", Text1.Text & ".py")
                         End If
-                        SaveText("Foundation.ShipDef." & Text17.Text & ".desc = '" & Text5.Text & "'", Text1.Text & ".py")
+                        SaveText("Foundation.ShipDef." & Text17.Text & ".desc = '" & PythonText(Text5.Text) & "'", Text1.Text & ".py")
                     ElseIf Text4.Text = "Dominion Ships" Then
                         SaveText("menuGroup = '" & Text4.Text & "'", Text1.Text & ".py")
                         SaveText("playerMenuGroup = '" & Text4.Text & "'", Text1.Text & ".py")
@@ -287,7 +287,7 @@ Partial Public Class Form1
                         Else
                             SaveText("Foundation.ShipDef." & Text17.Text & ".fCruiseWarp = " & Text8.Text & " + 0.0   # 0.0 makes sure that the number is a decimal number", Text1.Text & ".py")
                         End If
-                        SaveText("Foundation.ShipDef." & Text17.Text & ".desc = '" & Text5.Text & "'", Text1.Text & ".py")
+                        SaveText("Foundation.ShipDef." & Text17.Text & ".desc = '" & PythonText(Text5.Text) & "'", Text1.Text & ".py")
                     ElseIf Text4.Text = "Borg Ships" Then
                         SaveText("menuGroup = '" & Text4.Text & "'", Text1.Text & ".py")
                         SaveText("playerMenuGroup = '" & Text4.Text & "'", Text1.Text & ".py")
@@ -310,7 +310,7 @@ Partial Public Class Form1
                         Else
                             SaveText("Foundation.ShipDef." & Text17.Text & ".fCruiseWarp = " & Text8.Text & " + 0.0   # 0.0 makes sure that the number is a decimal number", Text1.Text & ".py")
                         End If
-                        SaveText("Foundation.ShipDef." & Text17.Text & ".desc = '" & Text5.Text & "'", Text1.Text & ".py")
+                        SaveText("Foundation.ShipDef." & Text17.Text & ".desc = '" & PythonText(Text5.Text) & "'", Text1.Text & ".py")
                     Else
                         SaveText("menuGroup = '" & Text4.Text & "'", Text1.Text & ".py")
                         SaveText("playerMenuGroup = '" & Text4.Text & "'", Text1.Text & ".py")
@@ -333,7 +333,7 @@ Partial Public Class Form1
                         Else
                             SaveText("Foundation.ShipDef." & Text17.Text & ".fCruiseWarp = " & Text8.Text & " + 0.0   # 0.0 makes sure that the number is a decimal number", Text1.Text & ".py")
                         End If
-                        SaveText("Foundation.ShipDef." & Text17.Text & ".desc = '" & Text5.Text & "'", Text1.Text & ".py")
+                        SaveText("Foundation.ShipDef." & Text17.Text & ".desc = '" & PythonText(Text5.Text) & "'", Text1.Text & ".py")
                     End If
 
                     SaveText("", Text1.Text & ".py")

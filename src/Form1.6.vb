@@ -87,8 +87,8 @@ Partial Public Class Form1
 				SaveText("", Text1.Text & ".py")
 				SaveText("", Text1.Text & ".py")
 				SaveText("abbrev = '" & Text1.Text & "'", Text1.Text & ".py") ' Obligatory line for the script
-				SaveText("iconName = '" & Text2.Text & "'", Text1.Text & ".py") ' Obligatory line for the script
-				SaveText("longName = '" & Text3.Text & "'", Text1.Text & ".py") ' Obligatory line for the script
+				SaveText("iconName = '" & PythonText(Text2.Text) & "'", Text1.Text & ".py") ' Obligatory line for the script
+				SaveText("longName = '" & PythonText(Text3.Text) & "'", Text1.Text & ".py") ' Obligatory line for the script
 				SaveText("shipFile = '" & Text1.Text & "'", Text1.Text & ".py") ' Obligatory line for the script
 				' Every generated ship uses App.SPECIES_GALAXY; no form field changes it.
 				SaveText("species = App.SPECIES_GALAXY", Text1.Text & ".py") ' Obligatory line for the script'
@@ -130,7 +130,7 @@ Partial Public Class Form1
 					' this branch.
 					SaveText("# Foundation.ShipDef." & Text1.Text & ".fMaxWarp", Text1.Text & ".py")
 					SaveText("# Foundation.ShipDef." & Text1.Text & ".fCruiseWarp", Text1.Text & ".py")
-					SaveText("Foundation.ShipDef." & Text1.Text & ".desc = '" & Text5.Text & "'", Text1.Text & ".py")
+					SaveText("Foundation.ShipDef." & Text1.Text & ".desc = '" & PythonText(Text5.Text) & "'", Text1.Text & ".py")
 
 					' If a Fed ship were to be created, this code is run
 				ElseIf Text4.Text = "Fed Ships" Then
@@ -166,7 +166,7 @@ Partial Public Class Form1
 					End If
 					' Text5 goes between single quotes as the description; an empty box writes
 					' desc = ''.
-					SaveText("Foundation.ShipDef." & Text1.Text & ".desc = '" & Text5.Text & "'", Text1.Text & ".py")
+					SaveText("Foundation.ShipDef." & Text1.Text & ".desc = '" & PythonText(Text5.Text) & "'", Text1.Text & ".py")
 
 
 					' If a Card ship were to be created, this code is run
@@ -192,7 +192,7 @@ Partial Public Class Form1
 					Else
 						SaveText("Foundation.ShipDef." & Text1.Text & ".fCruiseWarp = " & Text8.Text & " + 0.0   # 0.0 makes sure that the number is a decimal number", Text1.Text & ".py")
 					End If
-					SaveText("Foundation.ShipDef." & Text1.Text & ".desc = '" & Text5.Text & "'", Text1.Text & ".py")
+					SaveText("Foundation.ShipDef." & Text1.Text & ".desc = '" & PythonText(Text5.Text) & "'", Text1.Text & ".py")
 
 
 					' If a Klingon ship were to be created, this code is run
@@ -218,7 +218,7 @@ Partial Public Class Form1
 					Else
 						SaveText("Foundation.ShipDef." & Text1.Text & ".fCruiseWarp = " & Text8.Text & " + 0.0   # 0.0 makes sure that the number is a decimal number", Text1.Text & ".py")
 					End If
-					SaveText("Foundation.ShipDef." & Text1.Text & ".desc = '" & Text5.Text & "'", Text1.Text & ".py")
+					SaveText("Foundation.ShipDef." & Text1.Text & ".desc = '" & PythonText(Text5.Text) & "'", Text1.Text & ".py")
 
 
 					' If a Ferengi ship were to be created, this code is run
@@ -244,7 +244,7 @@ Partial Public Class Form1
 					Else
 						SaveText("Foundation.ShipDef." & Text1.Text & ".fCruiseWarp = " & Text8.Text & " + 0.0   # 0.0 makes sure that the number is a decimal number", Text1.Text & ".py")
 					End If
-					SaveText("Foundation.ShipDef." & Text1.Text & ".desc = '" & Text5.Text & "'", Text1.Text & ".py")
+					SaveText("Foundation.ShipDef." & Text1.Text & ".desc = '" & PythonText(Text5.Text) & "'", Text1.Text & ".py")
 
 
 					' If a Kessok ship were to be created, this code is run
@@ -270,7 +270,7 @@ Partial Public Class Form1
 					Else
 						SaveText("Foundation.ShipDef." & Text1.Text & ".fCruiseWarp = " & Text8.Text & " + 0.0   # 0.0 makes sure that the number is a decimal number", Text1.Text & ".py")
 					End If
-					SaveText("Foundation.ShipDef." & Text1.Text & ".desc = '" & Text5.Text & "'", Text1.Text & ".py")
+					SaveText("Foundation.ShipDef." & Text1.Text & ".desc = '" & PythonText(Text5.Text) & "'", Text1.Text & ".py")
 
 
 					' If a Romulan ship were to be created, this code is run
@@ -296,7 +296,7 @@ Partial Public Class Form1
 					Else
 						SaveText("Foundation.ShipDef." & Text1.Text & ".fCruiseWarp = " & Text8.Text & " + 0.0   # 0.0 makes sure that the number is a decimal number", Text1.Text & ".py")
 					End If
-					SaveText("Foundation.ShipDef." & Text1.Text & ".desc = '" & Text5.Text & "'", Text1.Text & ".py")
+					SaveText("Foundation.ShipDef." & Text1.Text & ".desc = '" & PythonText(Text5.Text) & "'", Text1.Text & ".py")
 
 
 				ElseIf Text4.Text = "Dominion Ships" Then
@@ -321,7 +321,7 @@ Partial Public Class Form1
 					Else
 						SaveText("Foundation.ShipDef." & Text1.Text & ".fCruiseWarp = " & Text8.Text & " + 0.0   # 0.0 makes sure that the number is a decimal number", Text1.Text & ".py")
 					End If
-					SaveText("Foundation.ShipDef." & Text1.Text & ".desc = '" & Text5.Text & "'", Text1.Text & ".py")
+					SaveText("Foundation.ShipDef." & Text1.Text & ".desc = '" & PythonText(Text5.Text) & "'", Text1.Text & ".py")
 
 
 					' If a Borg ship were to be created, this code is run
@@ -347,7 +347,7 @@ Partial Public Class Form1
 					Else
 						SaveText("Foundation.ShipDef." & Text1.Text & ".fCruiseWarp = " & Text8.Text & " + 0.0   # 0.0 makes sure that the number is a decimal number", Text1.Text & ".py")
 					End If
-					SaveText("Foundation.ShipDef." & Text1.Text & ".desc = '" & Text5.Text & "'", Text1.Text & ".py")
+					SaveText("Foundation.ShipDef." & Text1.Text & ".desc = '" & PythonText(Text5.Text) & "'", Text1.Text & ".py")
 
 
 				Else
@@ -376,7 +376,7 @@ Partial Public Class Form1
 					Else
 						SaveText("Foundation.ShipDef." & Text1.Text & ".fCruiseWarp = " & Text8.Text & " + 0.0   # 0.0 makes sure that the number is a decimal number", Text1.Text & ".py")
 					End If
-					SaveText("Foundation.ShipDef." & Text1.Text & ".desc = '" & Text5.Text & "'", Text1.Text & ".py")
+					SaveText("Foundation.ShipDef." & Text1.Text & ".desc = '" & PythonText(Text5.Text) & "'", Text1.Text & ".py")
 				End If
 
 

@@ -404,10 +404,15 @@ Partial Public Class Form1
             b = fi.DirectoryName & "\" & fi.Name
             c = fi.DirectoryName & "\" & fi.Name.Replace(".Disabled", "")
             ListBox1.Items.Add(d)
-            ' Rename raises an error when the target .py already exists; nothing here catches it,
-            ' so the loop stops and later files keep their .Disabled name.
-            Rename(b, c & ".py")
-            ListBox1.Items.Add(lngarr(143).ToString)
+            ' Rename raises an error when the target .py already exists. That file keeps its
+            ' .Disabled name, the error takes the place of the second status line, and the loop
+            ' goes on with the next file.
+            Try
+                Rename(b, c & ".py")
+                ListBox1.Items.Add(lngarr(143).ToString)
+            Catch ex As Exception
+                ListBox1.Items.Add(ex.Message)
+            End Try
         Next
         ' A second run needs a new folder choice, because only Button1 enables this button again.
         ' That also keeps sPath set whenever this handler can run.

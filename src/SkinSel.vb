@@ -65,8 +65,8 @@ Module SkinSel
 
 
         ' A missing theme file only resets the choice to "Default". The scan below still runs, so
-        ' the user can pick another theme.
-        If IO.File.Exists(AppPath() & "\" & Form1.ThemeSelection) = False Then
+        ' the user can pick another theme. "Default" names no file and is no missing theme.
+        If Form1.ThemeSelection <> "Default" AndAlso IO.File.Exists(AppPath() & "\" & Form1.ThemeSelection) = False Then
             MsgBox(Form1.lngarr(346).ToString, MsgBoxStyle.Information, Form1.lngarr(344).ToString)
             Form1.ThemeSelection = "Default"
         End If
@@ -78,7 +78,6 @@ Module SkinSel
             ' This is the same form that ThemeSelection holds, which lets MakeDefaultSkinSelection
             ' compare them.
             p = p.Replace(AppPath() & "\", "")
-            Form1.skinarrshort.Add(p)
 
             Dim sr As IO.StreamReader
 
@@ -106,7 +105,9 @@ Module SkinSel
             Loop
 
             sr.Close()
+            ' skinarrshort gets an entry only with a list box row, so both keep the same positions.
             If ln2 <> "None" Then
+                Form1.skinarrshort.Add(p)
                 Form2.ListBox2.Items.Add(ln2)
             End If
 
@@ -155,8 +156,8 @@ Module SkinSel
 
         Dim bfound As Boolean = False
         Dim loopct As Integer = 0
-        ' loopct is a position in skinarrshort but is used as a ListBox2 index. The two line up
-        ' only while every scanned file has a skinname= line.
+        ' loopct is a position in skinarrshort and is used as a ListBox2 index; LoadSkinProperties
+        ' adds to both together.
         For Each k As Object In Form1.skinarrshort
             Dim f As String = CType(k, String)
             f = f.ToString

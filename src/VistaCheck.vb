@@ -10,8 +10,9 @@ Module VistaCheck
         'Take the first integer value
 
         sPlatform = My.Computer.Info.OSVersion
-        ' Keep only the first character of the version string, e.g. "6.1.7601.65536" becomes "6".
-        sPlatform = sPlatform.Remove(1, sPlatform.Length - 1)
+        ' Keep only the major version before the first dot, e.g. "6.1.7601.65536" becomes "6" and
+        ' "10.0.19045.0" becomes "10".
+        sPlatform = sPlatform.Split("."c)(0)
         iVer = CInt(sPlatform)
 
         'Take action depend on platform
@@ -88,6 +89,8 @@ Module VistaCheck
                     process.Close()
                 Catch ex As Exception
                     MsgBox(Form1.lngarr(359).ToString, MsgBoxStyle.Critical, Form1.lngarr(358).ToString)
+                    ' With no build started, this one keeps running.
+                    Exit Sub
                 End Try
                 ' End stops this whole program after the form closes, so only the started build
                 ' remains.
@@ -118,7 +121,7 @@ Module VistaCheck
         'Get operatingsystem ID as string. Eg. "4.0" or "5.0"
         'Take the first integer value
         sPlatform = My.Computer.Info.OSVersion
-        sPlatform = sPlatform.Remove(1, sPlatform.Length - 1)
+        sPlatform = sPlatform.Split("."c)(0)
         iVer = CInt(sPlatform)
 
         'Take action depend on platform
@@ -155,7 +158,8 @@ Module VistaCheck
         ' start BCSMC-vista
         bVistaBinary = False
         sFileName = Command()
-        ' Quotes are stripped. An empty result starts the Vista build without arguments.
+        ' Quotes are stripped, and the path is quoted again when it is handed over, so a path with
+        ' spaces stays one argument. An empty result starts the Vista build without arguments.
         sFileName = sFileName.Replace("""", "")  'remove " char
         If sFileName <> "" Then
             bVistaBinary = True
@@ -163,7 +167,7 @@ Module VistaCheck
         Try
             If bVistaBinary Then
                 Dim process As System.Diagnostics.Process
-                process = System.Diagnostics.Process.Start(AppPath() & "\BCSMC-vista.exe", sFileName)
+                process = System.Diagnostics.Process.Start(AppPath() & "\BCSMC-vista.exe", """" & sFileName & """")
                 process.Close()
             Else
                 Dim process As System.Diagnostics.Process
@@ -172,6 +176,8 @@ Module VistaCheck
             End If
         Catch ex As Exception
             MsgBox("Cannot start BCSMC-vista.exe", MsgBoxStyle.Critical, "Critical Error")
+            ' With no build started, this one keeps running.
+            Exit Sub
         End Try
         Form1.Close()
         End

@@ -36,8 +36,10 @@ Public Class MenuTests
             End Using
         Next
         File.WriteAllLines(Path.Combine(skin, "bcsmcskin.ini"), {"skinname=Blue"}.Concat(keys.Select(Function(k) k & "=" & k & ".png")))
+        WriteDefaultSettings()
         OnUiThread(Sub()
                        StartProgram()
+                       Assert.Empty(Shown)
                        Forms.Form2.ListBox2.SelectedItem = "Blue"
                        ClickOn(Forms.Form2.Button4)
                    End Sub)

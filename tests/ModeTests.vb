@@ -61,7 +61,7 @@ Public Class ModeTests
                        ResetProgramFiles()
                        Dim folder = ProgramFile(Path.Combine("scripts", "mods"))
                        Directory.CreateDirectory(folder)
-                       For Each name In {"a.Disabled", "b.Disabled", "c.txt"}
+                       For Each name In {"a.Disabled", "b.Disabled", "c.txt", "a.py"}
                            File.WriteAllText(Path.Combine(folder, name), name)
                        Next
                        Dim main = StartProgram()
@@ -71,11 +71,14 @@ Public Class ModeTests
                        Assert.Equal(folder, main.RichTextBox1.Text)
                        Assert.True(main.Button2.Enabled)
                        ClickOn(main.Button2)
-                       Assert.Equal({"a.py", "b.py", "c.txt"}, Directory.GetFiles(folder).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f))
-                       Assert.Equal("a.Disabled", File.ReadAllText(Path.Combine(folder, "a.py")))
+                       Assert.Equal({"a.Disabled", "a.py", "b.py", "c.txt"}, Directory.GetFiles(folder).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f))
+                       Assert.Equal("a.py", File.ReadAllText(Path.Combine(folder, "a.py")))
+                       Assert.Equal("b.Disabled", File.ReadAllText(Path.Combine(folder, "b.py")))
                        Dim log = main.ListBox1.Items.Cast(Of String)().ToArray()
-                       Assert.Equal({"Fixing:", "Fixed.", "Fixing:", "Fixed."}, {log(0), log(2), log(3), log(5)})
+                       Assert.Equal({"Fixing:", "Fixing:"}, {log(0), log(3)})
                        Assert.Equal({"a", "b"}, {log(1), log(4)}.OrderBy(Function(n) n))
+                       Assert.Equal("Fixed.", If(log(1) = "b", log(2), log(5)))
+                       Assert.NotEqual("Fixed.", If(log(1) = "a", log(2), log(5)))
                        Assert.Equal(main.lngarr(144), main.RichTextBox1.Text)
                        Assert.False(main.Button2.Enabled)
                    End Sub)

@@ -26,7 +26,7 @@ Public Class PluginTests
                        main.Text2.Text = "GalaxyIcon"
                        main.Text3.Text = "Galaxy Class"
                        main.Text4.Text = "Fed Ships"
-                       main.Text5.Text = "A fine ship"
+                       main.Text5.Text = "Kirk's ship, see ships\"
                        main.Text7.Text = "9"
                        main.Text8.Text = "6"
                        Assert.StartsWith("Create Ship Plugin: The plugin Galaxy2.py is written into the ships folder: ", CreatePlugin(main))
@@ -36,7 +36,7 @@ Public Class PluginTests
                                      "Foundation.ShipDef.Galaxy2 = Foundation.FedShipDef(abbrev, species, { 'name': longName, 'iconName': iconName, 'shipFile': shipFile })",
                                      "Foundation.ShipDef.Galaxy2.fMaxWarp = 9 + 0.0   # 0.0 makes sure that the number is a decimal number",
                                      "Foundation.ShipDef.Galaxy2.fCruiseWarp = 6 + 0.0   # 0.0 makes sure that the number is a decimal number",
-                                     "Foundation.ShipDef.Galaxy2.desc = 'A fine ship'",
+                                     "Foundation.ShipDef.Galaxy2.desc = 'Kirk\'s ship, see ships\\'",
                                      "if menuGroup:           Foundation.ShipDef.Galaxy2.RegisterQBShipMenu(menuGroup)",
                                      "if playerMenuGroup:     Foundation.ShipDef.Galaxy2.RegisterQBPlayerShipMenu(playerMenuGroup)",
                                      "if Foundation.shipList._keyList.has_key(longName):",
@@ -161,6 +161,7 @@ Public Class PluginTests
                        main.Text17.Text = "Second"
                        main.Text3.Text = "Second Ship"
                        main.Text4.Text = "Romulan Ships"
+                       main.Text5.Text = "It's"
                        main.Text9.Text = "a"
                        main.Text10.Text = "b"
                        Answers.Enqueue("Yes")
@@ -169,6 +170,7 @@ Public Class PluginTests
                        Dim lines = Script("Pack.py")
                        Assert.Equal("import App", lines(0))
                        Assert.Contains("abbrev = 'Second'", lines)
+                       Assert.Contains("Foundation.ShipDef.Second.desc = 'It\'s'", lines)
                        Assert.Contains("Foundation.ShipDef.Second = Foundation.RomulanShipDef(abbrev, species, { 'name': longName, 'iconName': iconName, 'shipFile': shipFile })", lines)
                        Assert.Equal({"def SecondIDSwap(self):", "      retval = {'Textures': [['a', 'b']]}", "      return retval",
                                      "Foundation.ShipDef.Second.__dict__['SDT Entry'] = SecondIDSwap"}, lines.Skip(lines.Length - 4))

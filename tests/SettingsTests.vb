@@ -60,4 +60,32 @@ Public Class SettingsTests
                    End Sub)
         Directory.Delete(game, True)
     End Sub
+    <Fact>
+    Public Sub SettingsFilesThatCannotBeReadOrWrittenKeepTheDefaults()
+        ResetProgramFiles()
+        Dim names = {"settings.ini", "parameters.cfg", "options.ini"}
+        For Each name In names
+            Directory.CreateDirectory(ProgramFile(name))
+        Next
+        Try
+            OnUiThread(Sub()
+                           Dim main = StartProgram()
+                           Assert.Equal({"Settings: " & main.lngarr(103), "Unpacker Settings: " & main.lngarr(106), "Options: " & main.lngarr(109)}, Shown.Skip(1))
+                           Assert.Equal(ProgramDir & "\scripts\Custom\Ships\", Forms.Form2.TextBox1.Text)
+                           Assert.Equal(ProgramDir & "\unpacked\", Forms.Form3.TextBox1.Text)
+                       End Sub)
+        Finally
+            For Each name In names
+                Directory.Delete(ProgramFile(name))
+            Next
+        End Try
+        WriteDefaultSettings()
+        Using settings = New FileStream(ProgramFile("settings.ini"), FileMode.Open, FileAccess.Read, FileShare.None),
+              parameters = New FileStream(ProgramFile("parameters.cfg"), FileMode.Open, FileAccess.Read, FileShare.None)
+            OnUiThread(Sub()
+                           Dim main = StartProgram()
+                           Assert.Equal({"Settings: " & main.lngarr(102), "Unpacker Settings: " & main.lngarr(105)}, Shown.Skip(1))
+                       End Sub)
+        End Using
+    End Sub
 End Class
