@@ -108,7 +108,7 @@ Module LanguageSel
             ' "=", so entries must run 0, 1, 2 and so on in order. Any other line, such as a blank
             ' line, a note or an entry out of sequence, is skipped without advancing the counter.
             If sb.Contains("=") And sb.StartsWith(CStr(al)) Then
-                sb = sb.Replace(al.ToString + "=", "")
+                sb = sb.Substring(Len(al.ToString + "="))
                 al = al + 1
                 ' Entries are appended, so lngarr must be empty when this runs for lngarr(n) to
                 ' hold entry n.
