@@ -5,7 +5,6 @@ Imports ICSharpCode.SharpZipLib.GZip
 Imports System.Drawing.Printing
 
 Partial Public Class Form1
-    Inherits System.Windows.Forms.Form
 
 
     ''' <summary>

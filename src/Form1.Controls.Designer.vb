@@ -1,5 +1,4 @@
 Partial Class Form1
-	Inherits System.Windows.Forms.Form
 	Friend WithEvents Label1 As System.Windows.Forms.Label
 	Friend WithEvents Label2 As System.Windows.Forms.Label
 	Friend WithEvents Label3 As System.Windows.Forms.Label

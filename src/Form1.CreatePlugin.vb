@@ -4,7 +4,6 @@ Imports System.Runtime.InteropServices
 Imports Microsoft.VisualBasic
 
 Partial Public Class Form1
-    Inherits System.Windows.Forms.Form
 
 	Private Sub Command2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command2.Click
 		' Nothing is created or checked until the user answers Yes; any other answer only shows

@@ -1,5 +1,4 @@
 Partial Public Class Form1
-    Inherits System.Windows.Forms.Form
 
     Public version As String = "v5.6"
     Public skinarr As New ArrayList

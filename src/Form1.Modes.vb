@@ -4,7 +4,6 @@ Imports System.Runtime.Serialization.Formatters.Binary
 Imports ICSharpCode.SharpZipLib
 Imports System.Math
 Partial Public Class Form1
-    Inherits System.Windows.Forms.Form
 
     Private Sub Text1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Text1.TextChanged
         ' Text3 follows every edit of Text1 and overwrites anything typed into Text3 directly.

@@ -1,7 +1,6 @@
 Imports System.IO
 
 Partial Public Class Form1
-    Inherits System.Windows.Forms.Form
 
     Public ModeSelected As String
     Public LangSelection As String

@@ -3,7 +3,6 @@ Imports System.Windows.Forms
 Imports System.Math
 Imports Microsoft.VisualBasic
 Partial Public Class Form1
-    Inherits System.Windows.Forms.Form
     ''' <summary>
     ''' lngarr supplies message texts, message titles and the reset text of the game-folder field,
     ''' all read by index.

@@ -4,7 +4,6 @@ Imports System.IO
 Imports ICSharpCode.SharpZipLib.Zip
 
 Partial Public Class Form1
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' The standard right-click text menu offers Paste, so a warning is shown on the press.
