@@ -53,8 +53,8 @@ Partial Public Class Form1
         ' Handled then drops that character. Chr(8) is Backspace and Chr(127) is listed alongside
         ' it; removing Chr(8) would stop Backspace from working here. Any other control character
         ' is discarded.
-        Dim zahlen As String = "0123456789QWERTZUIOPASDFGHJKLYXCVBNMqwertzuiopasdfghjklyxcvbnm_.,-" & Chr(127) & Chr(8)
-        If InStr(zahlen, e.KeyChar) = 0 Then
+        Dim strValidate As String = "0123456789QWERTZUIOPASDFGHJKLYXCVBNMqwertzuiopasdfghjklyxcvbnm_.,-" & Chr(127) & Chr(8)
+        If InStr(strValidate, e.KeyChar) = 0 Then
             e.Handled = True
         End If
     End Sub
@@ -77,8 +77,8 @@ Partial Public Class Form1
 
     Private Sub Text2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Text2.KeyPress
         ' The list is identical to Text1's, so no space can be typed here.
-        Dim zahlen As String = "0123456789QWERTZUIOPASDFGHJKLYXCVBNMqwertzuiopasdfghjklyxcvbnm_.,-" & Chr(127) & Chr(8)
-        If InStr(zahlen, e.KeyChar) = 0 Then
+        Dim strValidate As String = "0123456789QWERTZUIOPASDFGHJKLYXCVBNMqwertzuiopasdfghjklyxcvbnm_.,-" & Chr(127) & Chr(8)
+        If InStr(strValidate, e.KeyChar) = 0 Then
             e.Handled = True
         End If
     End Sub
@@ -100,8 +100,8 @@ Partial Public Class Form1
     Private Sub Text3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Text3.KeyPress
         ' This is the same list as Text1's with a leading space, so spaces are allowed in this
         ' box.
-        Dim zahlen As String = " 0123456789QWERTZUIOPASDFGHJKLYXCVBNMqwertzuiopasdfghjklyxcvbnm_.,-" & Chr(127) & Chr(8)
-        If InStr(zahlen, e.KeyChar) = 0 Then
+        Dim strValidate As String = " 0123456789QWERTZUIOPASDFGHJKLYXCVBNMqwertzuiopasdfghjklyxcvbnm_.,-" & Chr(127) & Chr(8)
+        If InStr(strValidate, e.KeyChar) = 0 Then
             e.Handled = True
         End If
     End Sub
@@ -113,8 +113,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Text4_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Text4.KeyPress
-        Dim zahlen As String = " 0123456789QWERTZUIOPASDFGHJKLYXCVBNMqwertzuiopasdfghjklyxcvbnm_.,-" & Chr(127) & Chr(8)
-        If InStr(zahlen, e.KeyChar) = 0 Then
+        Dim strValidate As String = " 0123456789QWERTZUIOPASDFGHJKLYXCVBNMqwertzuiopasdfghjklyxcvbnm_.,-" & Chr(127) & Chr(8)
+        If InStr(strValidate, e.KeyChar) = 0 Then
             e.Handled = True
         End If
     End Sub
@@ -136,8 +136,8 @@ Partial Public Class Form1
     Private Sub Text5_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Text5.KeyPress
         ' Like Text3, this list accepts spaces, and it also accepts backslash and slash. This is
         ' the only box that takes path separators.
-        Dim zahlen As String = " 0123456789QWERTZUIOPASDFGHJKLYXCVBNMqwertzuiopasdfghjklyxcvbnm_.,-\/" & Chr(127) & Chr(8)
-        If InStr(zahlen, e.KeyChar) = 0 Then
+        Dim strValidate As String = " 0123456789QWERTZUIOPASDFGHJKLYXCVBNMqwertzuiopasdfghjklyxcvbnm_.,-\/" & Chr(127) & Chr(8)
+        If InStr(strValidate, e.KeyChar) = 0 Then
             e.Handled = True
         End If
     End Sub
@@ -158,8 +158,8 @@ Partial Public Class Form1
 
     Private Sub Text6_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Text6.KeyPress
         ' The list is the same as for Text3 and Text4, and spaces are allowed.
-        Dim zahlen As String = " 0123456789QWERTZUIOPASDFGHJKLYXCVBNMqwertzuiopasdfghjklyxcvbnm_.,-" & Chr(127) & Chr(8)
-        If InStr(zahlen, e.KeyChar) = 0 Then
+        Dim strValidate As String = " 0123456789QWERTZUIOPASDFGHJKLYXCVBNMqwertzuiopasdfghjklyxcvbnm_.,-" & Chr(127) & Chr(8)
+        If InStr(strValidate, e.KeyChar) = 0 Then
             e.Handled = True
         End If
     End Sub
@@ -181,8 +181,8 @@ Partial Public Class Form1
     Private Sub Text7_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Text7.KeyPress
         ' Only digits and the dot are accepted. Characters are checked one at a time, so the
         ' number and position of dots are never checked, and "1..2" passes.
-        Dim zahlen As String = "0123456789." & Chr(127) & Chr(8)
-        If InStr(zahlen, e.KeyChar) = 0 Then
+        Dim strValidate As String = "0123456789." & Chr(127) & Chr(8)
+        If InStr(strValidate, e.KeyChar) = 0 Then
             e.Handled = True
         End If
     End Sub
