@@ -15,12 +15,7 @@ Partial Public Class Form1
     Private Sub Command16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command16.Click
         'Save
         If MsgBox(lngarr(111).ToString, MsgBoxStyle.YesNo, lngarr(110).ToString) = MsgBoxResult.Yes Then
-            ' Both flags are declared as Strings. Assigning True stores its text, and each later
-            ' comparison with True converts that text back to a Boolean, so they still act as
-            ' flags.
-            Dim continuee, submenuu As String
-            continuee = True
-            submenuu = True
+            Dim Status As Boolean = True, SubMenu As Boolean = True
             ' CreatePath runs before the existence check, so it runs even when the save stops
             ' there.
             Call CreatePath()
@@ -39,30 +34,30 @@ Partial Public Class Form1
                     End If
                 End If
                 ' The required fields are checked in this order: Text17, Text3, Text4. Only the
-                ' first empty one gets a message, because continuee is already false for the rest.
+                ' first empty one gets a message, because Status is already false for the rest.
                 ' If any of them is empty, nothing is written.
                 If Text17.Text = "" Then
-                    If continuee = True Then
+                    If Status = True Then
                         MsgBox(lngarr(118).ToString, MsgBoxStyle.Critical, lngarr(117).ToString)
                     End If
-                    continuee = False
+                    Status = False
                 End If
                 If Text3.Text = "" Then
-                    If continuee = True Then
+                    If Status = True Then
                         MsgBox(lngarr(119).ToString, MsgBoxStyle.Critical, lngarr(117).ToString)
                     End If
-                    continuee = False
+                    Status = False
                 End If
                 If Text4.Text = "" Then
-                    If continuee = True Then
+                    If Status = True Then
                         MsgBox(lngarr(120).ToString, MsgBoxStyle.Critical, lngarr(117).ToString)
                     End If
-                    continuee = False
+                    Status = False
                 End If
 
                 ' This message appears before the first line is written, once all three required
                 ' fields are filled.
-                If continuee = True Then
+                If Status = True Then
                     MsgBox(lngarr(121).ToString & " " & Text1.Text & ".py " & lngarr(122).ToString & ": " & Form2.TextBox1.Text, MsgBoxStyle.Information, lngarr(123).ToString)
 
                     'Save
@@ -86,12 +81,12 @@ Partial Public Class Form1
                     SaveText("shipFile = '" & Text17.Text & "'", Text1.Text & ".py")
                     ' species is always App.SPECIES_GALAXY, whatever the form holds.
                     SaveText("species = App.SPECIES_GALAXY", Text1.Text & ".py")
-                    ' An empty Text6 writes only a commented placeholder and clears submenuu. The
+                    ' An empty Text6 writes only a commented placeholder and clears SubMenu. The
                     ' generated script then never assigns SubMenu, so the definition below must
                     ' not pass it.
                     If Text6.Text = "" Then
                         SaveText("# SubMenu", Text1.Text & ".py")
-                        submenuu = False
+                        SubMenu = False
                     Else
                         SaveText("SubMenu = '" & Text6.Text & "'", Text1.Text & ".py")
                     End If
@@ -106,7 +101,7 @@ Partial Public Class Form1
                         SaveText("playerMenuGroup = ''", Text1.Text & ".py")
                         SaveText("", Text1.Text & ".py")
                         SaveText("", Text1.Text & ".py")
-                        If submenuu = True Then
+                        If SubMenu = True Then
                             SaveText("Foundation.ShipDef." & Text17.Text & " = Foundation.StarBaseDef(abbrev, species, { 'name': longName, 'iconName': iconName, 'shipFile': shipFile, 'SubMenu': SubMenu })", Text1.Text & ".py")
                         Else
                             SaveText("Foundation.ShipDef." & Text17.Text & " = Foundation.StarBaseDef(abbrev, species, { 'name': longName, 'iconName': iconName, 'shipFile': shipFile })", Text1.Text & ".py")
@@ -117,15 +112,14 @@ Partial Public Class Form1
                         ' not used in this branch.
                         SaveText("# Foundation.ShipDef." & Text17.Text & ".fMaxWarp", Text1.Text & ".py")
                         SaveText("# Foundation.ShipDef." & Text17.Text & ".fCruiseWarp", Text1.Text & ".py")
-                        ' The description is also single-quoted, so Text5 must fit on one line and
-                        ' hold no single quote.
+                        ' The description is also single-quoted, so Text5 must fit on one line.
                         SaveText("Foundation.ShipDef." & Text17.Text & ".desc = '" & PythonText(Text5.Text) & "'", Text1.Text & ".py")
                     ElseIf Text4.Text = "Fed Ships" Then
                         SaveText("menuGroup = '" & Text4.Text & "'", Text1.Text & ".py")
                         SaveText("playerMenuGroup = '" & Text4.Text & "'", Text1.Text & ".py")
                         SaveText("", Text1.Text & ".py")
                         SaveText("", Text1.Text & ".py")
-                        If submenuu = True Then
+                        If SubMenu = True Then
                             SaveText("Foundation.ShipDef." & Text17.Text & " = Foundation.FedShipDef(abbrev, species, { 'name': longName, 'iconName': iconName, 'shipFile': shipFile, 'SubMenu': SubMenu })", Text1.Text & ".py")
                         Else
                             SaveText("Foundation.ShipDef." & Text17.Text & " = Foundation.FedShipDef(abbrev, species, { 'name': longName, 'iconName': iconName, 'shipFile': shipFile })", Text1.Text & ".py")
@@ -154,7 +148,7 @@ Partial Public Class Form1
                         SaveText("playerMenuGroup = '" & Text4.Text & "'", Text1.Text & ".py")
                         SaveText("", Text1.Text & ".py")
                         SaveText("", Text1.Text & ".py")
-                        If submenuu = True Then
+                        If SubMenu = True Then
                             SaveText("Foundation.ShipDef." & Text17.Text & " = Foundation.CardShipDef(abbrev, species, { 'name': longName, 'iconName': iconName, 'shipFile': shipFile, 'SubMenu': SubMenu })", Text1.Text & ".py")
                         Else
                             SaveText("Foundation.ShipDef." & Text17.Text & " = Foundation.CardShipDef(abbrev, species, { 'name': longName, 'iconName': iconName, 'shipFile': shipFile })", Text1.Text & ".py")
@@ -177,7 +171,7 @@ Partial Public Class Form1
                         SaveText("playerMenuGroup = '" & Text4.Text & "'", Text1.Text & ".py")
                         SaveText("", Text1.Text & ".py")
                         SaveText("", Text1.Text & ".py")
-                        If submenuu = True Then
+                        If SubMenu = True Then
                             SaveText("Foundation.ShipDef." & Text17.Text & " = Foundation.KlingonShipDef(abbrev, species, { 'name': longName, 'iconName': iconName, 'shipFile': shipFile, 'SubMenu': SubMenu })", Text1.Text & ".py")
                         Else
                             SaveText("Foundation.ShipDef." & Text17.Text & " = Foundation.KlingonShipDef(abbrev, species, { 'name': longName, 'iconName': iconName, 'shipFile': shipFile })", Text1.Text & ".py")
@@ -200,7 +194,7 @@ Partial Public Class Form1
                         SaveText("playerMenuGroup = '" & Text4.Text & "'", Text1.Text & ".py")
                         SaveText("", Text1.Text & ".py")
                         SaveText("", Text1.Text & ".py")
-                        If submenuu = True Then
+                        If SubMenu = True Then
                             SaveText("Foundation.ShipDef." & Text17.Text & " = Foundation.FerengiShipDef(abbrev, species, { 'name': longName, 'iconName': iconName, 'shipFile': shipFile, 'SubMenu': SubMenu })", Text1.Text & ".py")
                         Else
                             SaveText("Foundation.ShipDef." & Text17.Text & " = Foundation.FerengiShipDef(abbrev, species, { 'name': longName, 'iconName': iconName, 'shipFile': shipFile })", Text1.Text & ".py")
@@ -223,7 +217,7 @@ Partial Public Class Form1
                         SaveText("playerMenuGroup = '" & Text4.Text & "'", Text1.Text & ".py")
                         SaveText("", Text1.Text & ".py")
                         SaveText("", Text1.Text & ".py")
-                        If submenuu = True Then
+                        If SubMenu = True Then
                             SaveText("Foundation.ShipDef." & Text17.Text & " = Foundation.KessokShipDef(abbrev, species, { 'name': longName, 'iconName': iconName, 'shipFile': shipFile, 'SubMenu': SubMenu })", Text1.Text & ".py")
                         Else
                             SaveText("Foundation.ShipDef." & Text17.Text & " = Foundation.KessokShipDef(abbrev, species, { 'name': longName, 'iconName': iconName, 'shipFile': shipFile })", Text1.Text & ".py")
@@ -246,7 +240,7 @@ Partial Public Class Form1
                         SaveText("playerMenuGroup = '" & Text4.Text & "'", Text1.Text & ".py")
                         SaveText("", Text1.Text & ".py")
                         SaveText("", Text1.Text & ".py")
-                        If submenuu = True Then
+                        If SubMenu = True Then
                             SaveText("Foundation.ShipDef." & Text17.Text & " = Foundation.RomulanShipDef(abbrev, species, { 'name': longName, 'iconName': iconName, 'shipFile': shipFile, 'SubMenu': SubMenu })", Text1.Text & ".py")
                         Else
                             SaveText("Foundation.ShipDef." & Text17.Text & " = Foundation.RomulanShipDef(abbrev, species, { 'name': longName, 'iconName': iconName, 'shipFile': shipFile })", Text1.Text & ".py")
@@ -269,7 +263,7 @@ Partial Public Class Form1
                         SaveText("playerMenuGroup = '" & Text4.Text & "'", Text1.Text & ".py")
                         SaveText("", Text1.Text & ".py")
                         SaveText("", Text1.Text & ".py")
-                        If submenuu = True Then
+                        If SubMenu = True Then
                             SaveText("Foundation.ShipDef." & Text17.Text & " = Foundation.DominionShipDef(abbrev, species, { 'name': longName, 'iconName': iconName, 'shipFile': shipFile, 'SubMenu': SubMenu })", Text1.Text & ".py")
                         Else
                             SaveText("Foundation.ShipDef." & Text17.Text & " = Foundation.DominionShipDef(abbrev, species, { 'name': longName, 'iconName': iconName, 'shipFile': shipFile })", Text1.Text & ".py")
@@ -292,7 +286,7 @@ Partial Public Class Form1
                         SaveText("playerMenuGroup = '" & Text4.Text & "'", Text1.Text & ".py")
                         SaveText("", Text1.Text & ".py")
                         SaveText("", Text1.Text & ".py")
-                        If submenuu = True Then
+                        If SubMenu = True Then
                             SaveText("Foundation.ShipDef." & Text17.Text & " = Foundation.BorgShipDef(abbrev, species, { 'name': longName, 'iconName': iconName, 'shipFile': shipFile, 'SubMenu': SubMenu })", Text1.Text & ".py")
                         Else
                             SaveText("Foundation.ShipDef." & Text17.Text & " = Foundation.BorgShipDef(abbrev, species, { 'name': longName, 'iconName': iconName, 'shipFile': shipFile })", Text1.Text & ".py")
@@ -315,7 +309,7 @@ Partial Public Class Form1
                         SaveText("playerMenuGroup = '" & Text4.Text & "'", Text1.Text & ".py")
                         SaveText("", Text1.Text & ".py")
                         SaveText("", Text1.Text & ".py")
-                        If submenuu = True Then
+                        If SubMenu = True Then
                             SaveText("Foundation.ShipDef." & Text17.Text & " = Foundation.ShipDef(abbrev, species, { 'name': longName, 'iconName': iconName, 'shipFile': shipFile, 'SubMenu': SubMenu })", Text1.Text & ".py")
                         Else
                             SaveText("Foundation.ShipDef." & Text17.Text & " = Foundation.ShipDef(abbrev, species, { 'name': longName, 'iconName': iconName, 'shipFile': shipFile })", Text1.Text & ".py")

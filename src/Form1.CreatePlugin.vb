@@ -13,7 +13,7 @@ Partial Public Class Form1
 			' #######################################
 			' Variable creation and initial values
 			' #######################################
-			Dim Status As String = True, SubMenu As String = True
+			Dim Status As Boolean = True, SubMenu As Boolean = True
 
 			'*****************************
 			' *** MAIN PROGRAM CODE ***
@@ -41,9 +41,8 @@ Partial Public Class Form1
 			' is all required information added ?
 			' #######################################
 			If Text1.Text = "" Then
-				' Status is a String holding "True" or "False"; comparing it with True converts it
-				' back to Boolean. Text2 and Text5 are not checked, so an empty icon name or
-				' description is written as ''.
+				' Text2 and Text5 are not checked, so an empty icon name or description is written
+				' as ''.
 				MsgBox(lngarr(131).ToString, MsgBoxStyle.Critical, lngarr(130).ToString)
 				Status = False
 			End If
@@ -394,12 +393,10 @@ Partial Public Class Form1
 				SaveText("      Foundation.ShipDef.__dict__[longName].friendlyDetails[2] = Foundation.shipList[longName].friendlyDetails[2]", Text1.Text & ".py") ' Some obligatory lines for the script
 				SaveText("      Foundation.ShipDef.__dict__[longName].enemyDetails[2] = Foundation.shipList[longName].enemyDetails[2]", Text1.Text & ".py") ' Some obligatory lines for the script
 
-				' TexCounted is a String holding "0"; each + 1 converts it to a number and stores
-				' the result back as text, and the TexCounted = 1 to 4 tests convert it again. A
-				' pair counts only when both of its boxes are filled, so a pair with one empty box
+				' A pair counts only when both of its boxes are filled, so a pair with one empty box
 				' is left out of the count and out of the script. With no complete pair, none of
 				' the branches below runs and no IDSwap function is written.
-				Dim TexCounted As String = 0 ' new
+				Dim TexCounted As Integer = 0 ' new
 				' #####################################################
 				' Newer code: the counting of the numbers:
 				' #####################################################
