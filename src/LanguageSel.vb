@@ -1,17 +1,15 @@
 Imports System.IO
 Module LanguageSel
     Public Sub GetLanguage()
-        Dim document As String
         Dim count As Integer = 0
         If IO.File.Exists(AppPath() + "\options.ini") Then
-            Dim document2 As String
-            Dim writer As StreamReader = File.OpenText(AppPath() + "\options.ini")
-            Do While writer.Peek <> -1
-                document2 = writer.ReadLine
+            Dim reader As StreamReader = File.OpenText(AppPath() + "\options.ini")
+            Do While reader.Peek <> -1
+                reader.ReadLine()
                 count = count + 1
 
             Loop
-            writer.Close()
+            reader.Close()
             ' Each line is counted, blank ones included. The language is read from the fifth line,
             ' so the settings are trusted only when the file has exactly 6 lines.
             If count <> 6 Then 'if there aren't 6 lines in the Options.INI file then don't bother reading the rest of the options, something is wrong with the Options !
@@ -20,16 +18,15 @@ Module LanguageSel
             End If
             ' The counting pass used up the first reader, so the file is opened again to read from
             ' the top.
-            writer = File.OpenText(AppPath() + "\options.ini")
-            document = writer.ReadLine
-            Dim document9 As String = writer.ReadLine
-            Dim document10 As String = writer.ReadLine
-            Dim document11 As String = writer.ReadLine
+            reader = File.OpenText(AppPath() + "\options.ini")
+            reader.ReadLine()
+            reader.ReadLine()
+            reader.ReadLine()
+            reader.ReadLine()
             ' The reads before this one only move the reader to the fifth line, which holds the
             ' language name without its .lng extension.
-            Dim LangDir As String = writer.ReadLine
-            Dim document12 As String = writer.ReadLine
-            writer.Close()
+            Dim LangDir As String = reader.ReadLine
+            reader.Close()
             Form1.LangSelection = LangDir             'Language Selection
 
         Else 'If options.ini file is missing/corrupted, don't even bother reading it, just set the program to English
@@ -55,25 +52,25 @@ Module LanguageSel
             Form1.Close() : End
         End If
         'Preferably English.lng is going to be included in the BCSMC installer, since in theory a mission critical file shouldn't get deleted
-        Dim HL As New DirectoryInfo(AppPath() + "\languages")
-        Dim FileL() As FileInfo = HL.GetFiles("*.lng") 'load all lng files
+        Dim di As New DirectoryInfo(AppPath() + "\languages")
+        Dim aryFi() As FileInfo = di.GetFiles("*.lng") 'load all lng files
         ' The list is cleared first so it holds exactly the files found on this pass.
         ' MakeDefaultLanguageSelection later looks up names by their position in this list.
         Form2.ListBox1.Items.Clear()
-        Dim Fis As FileInfo 'Strip Everything that's after the dot
-        For Each Fis In FileL
-            Dim Ff As String = Fis.Name
+        Dim fi As FileInfo 'Strip Everything that's after the dot
+        For Each fi In aryFi
+            Dim sName As String = fi.Name
             ' Trims one character at a time from the end until a dot is last, then the next
             ' statement drops the dot. For "English.lng" this goes English.ln, English.l,
             ' English., English. Only the text after the last dot is removed, so "my.lang.lng"
             ' lists as "my.lang". Every name matched *.lng contains a dot, so the loop always
             ' stops.
-            While Not Ff.EndsWith(".") 'Strip EVERYTHING after the Extension 
-                Ff = Ff.Remove(Ff.Length - 1, 1)
+            While Not sName.EndsWith(".") 'Strip EVERYTHING after the Extension 
+                sName = sName.Remove(sName.Length - 1, 1)
             End While
-            Ff = Ff.Remove(Ff.Length - 1, 1)
-            Form2.ListBox1.Items.Add(Ff)
-        Next Fis
+            sName = sName.Remove(sName.Length - 1, 1)
+            Form2.ListBox1.Items.Add(sName)
+        Next fi
         ' The process ends when the list is empty, so later steps can always select an item.
         If Form2.ListBox1.Items.Count <= 0 Then
             MsgBox("BCSMC did not find any language files needed to operate, the program will now terminate!", MsgBoxStyle.Critical, "No Language Files!")
@@ -82,46 +79,42 @@ Module LanguageSel
     End Sub
 
     Public Sub MakeDefaultLanguageSelection()
-        Dim sfsa, al As Integer
+        Dim iSelected, iEntry As Integer
         ' IndexOf compares the saved name with the listed file names using string equality, which
         ' is case-sensitive, so "english" does not match "English".
-        Dim Holdx As Integer = Form2.ListBox1.Items.IndexOf(Form1.LangSelection)
-        If Holdx <= -1 Then
-            Holdx = Form2.ListBox1.Items.IndexOf("English")
+        Dim iIndex As Integer = Form2.ListBox1.Items.IndexOf(Form1.LangSelection)
+        If iIndex <= -1 Then
+            iIndex = Form2.ListBox1.Items.IndexOf("English")
             MsgBox("Selected language not found.", MsgBoxStyle.Exclamation, "Reverting To English Language")
         End If
         ' The selected index is read back and used to build the file path, so the file loaded is
         ' always the one shown as selected.
-        Form2.ListBox1.SelectedIndex = Holdx
-        sfsa = Form2.ListBox1.SelectedIndex
+        Form2.ListBox1.SelectedIndex = iIndex
+        iSelected = Form2.ListBox1.SelectedIndex
         Dim sr As StreamReader
-        Dim sb As String
-        Dim Dinfo As String = CStr(Form2.ListBox1.Items(sfsa))
-        Dim FFG As String = Dinfo.ToString
-        al = 0
-        sr = File.OpenText(AppPath() + "\languages\" + FFG + ".lng")
-        ' sr1 refers to the same reader as sr, so Peek and ReadLine move through the same stream.
-        Dim sr1 As StreamReader = sr
+        Dim sLine As String
+        Dim sLanguage As String = CStr(Form2.ListBox1.Items(iSelected))
+        iEntry = 0
+        sr = File.OpenText(AppPath() + "\languages\" + sLanguage + ".lng")
         Do While sr.Peek <> -1
-            sb = sr1.ReadLine
+            sLine = sr.ReadLine
             ' An entry is accepted only if it starts with the next expected number and contains
             ' "=", so entries must run 0, 1, 2 and so on in order. Any other line, such as a blank
             ' line, a note or an entry out of sequence, is skipped without advancing the counter.
-            If sb.Contains("=") And sb.StartsWith(CStr(al)) Then
-                sb = sb.Substring(Len(al.ToString + "="))
-                al = al + 1
+            If sLine.Contains("=") And sLine.StartsWith(CStr(iEntry)) Then
+                sLine = sLine.Substring(Len(iEntry.ToString + "="))
+                iEntry = iEntry + 1
                 ' Entries are appended, so lngarr must be empty when this runs for lngarr(n) to
                 ' hold entry n.
-                Form1.lngarr.Add(sb)
+                Form1.lngarr.Add(sLine)
             End If
         Loop
-        sr1 = Nothing
         sr.Close()
 
-        ' Each accepted entry raises al by one, so a file holding entries 0 to 365 ends with al =
-        ' 366. A missing or out-of-order number stops the count early, and extra entries after 365
-        ' push it past 366; either way the program ends.
-        If al <> 366 Then
+        ' Each accepted entry raises iEntry by one, so a file holding entries 0 to 365 ends with
+        ' iEntry = 366. A missing or out-of-order number stops the count early, and extra entries
+        ' after 365 push it past 366; either way the program ends.
+        If iEntry <> 366 Then
             MsgBox("The language file is invalid, program will now terminate", MsgBoxStyle.Critical, "Invalid Language File")
             Form1.Close() : End
         End If
