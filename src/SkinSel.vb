@@ -7,18 +7,16 @@ Module SkinSel
     ''' </summary>
     Sub GetSkin()
 
-        Dim temp As String
         Dim totline As Integer
         totline = 0
         If IO.File.Exists(AppPath() & "\options.ini") Then
             Dim sr As IO.StreamReader
 
-            Dim tempstring As String
             sr = IO.File.OpenText(AppPath() & "\options.ini")
             ' This first pass only counts lines. The reader is then at the end of the file, so the
             ' second pass opens the file again.
             Do While sr.Peek <> -1
-                tempstring = sr.ReadLine
+                sr.ReadLine()
                 totline = totline + 1
             Loop
 
@@ -32,11 +30,11 @@ Module SkinSel
 
                 ' The first five values are read only to move the reader to line six. They are not
                 ' used here.
-                temp = sr.ReadLine
-                Dim tempmode As String = sr.ReadLine
-                Dim tempfixer As String = sr.ReadLine
-                Dim templogs As String = sr.ReadLine
-                Dim tempupdates As String = sr.ReadLine
+                sr.ReadLine()
+                sr.ReadLine()
+                sr.ReadLine()
+                sr.ReadLine()
+                sr.ReadLine()
                 Dim tempskin As String = sr.ReadLine
                 sr.Close()
 
@@ -71,9 +69,7 @@ Module SkinSel
             Form1.ThemeSelection = "Default"
         End If
         ScanDirectory(AppPath() & "\skins")
-        For Each pp As Object In Form1.skinarr
-            Dim p As String = CType(pp, String)
-            p = p.ToString
+        For Each p As String In Form1.skinarr
             ' The short form is relative to the app folder, such as "skins\Blue\bcsmcskin.ini".
             ' This is the same form that ThemeSelection holds, which lets MakeDefaultSkinSelection
             ' compare them.
@@ -158,9 +154,7 @@ Module SkinSel
         Dim loopct As Integer = 0
         ' loopct is a position in skinarrshort and is used as a ListBox2 index; LoadSkinProperties
         ' adds to both together.
-        For Each k As Object In Form1.skinarrshort
-            Dim f As String = CType(k, String)
-            f = f.ToString
+        For Each f As String In Form1.skinarrshort
             If f = Form1.ThemeSelection Then
                 bfound = True
                 Exit For
@@ -209,76 +203,30 @@ Module SkinSel
 
             temp = sr.ReadLine
             If temp.StartsWith("preview=") = True Then
-                Dim str As String = temp
-
-
-                str = str.Replace("preview=", "")
-                Dim pth As String = IO.Path.Combine(AppPath(), path, str)
-                Dim img As New Bitmap(pth)
-                Form1.btpreview = img
+                Dim pth As String = IO.Path.Combine(AppPath(), path, temp.Replace("preview=", ""))
+                Form1.btpreview = New Bitmap(pth)
             ElseIf temp.StartsWith("background=") = True Then
-                Dim str As String = temp
-
-
-                str = str.Replace("background=", "")
-                Dim pth As String = IO.Path.Combine(AppPath(), path, str)
-                Dim img As New Bitmap(pth)
-
-                Form1.btbackground = img
+                Dim pth As String = IO.Path.Combine(AppPath(), path, temp.Replace("background=", ""))
+                Form1.btbackground = New Bitmap(pth)
             ElseIf temp.StartsWith("staticbutton=") = True Then
-                Dim str As String = temp
-
-
-                str = str.Replace("staticbutton=", "")
-                Dim pth As String = IO.Path.Combine(AppPath(), path, str)
-                Dim img As New Bitmap(pth)
-
-                Form1.btstaticbutton = img
+                Dim pth As String = IO.Path.Combine(AppPath(), path, temp.Replace("staticbutton=", ""))
+                Form1.btstaticbutton = New Bitmap(pth)
             ElseIf temp.StartsWith("buttonhover=") = True Then
-                Dim str As String = temp
-
-                str = str.Replace("buttonhover=", "")
-                Dim pth As String = IO.Path.Combine(AppPath(), path, str)
-                Dim img As New Bitmap(pth)
-
-                Form1.btbuttonhover = img
+                Dim pth As String = IO.Path.Combine(AppPath(), path, temp.Replace("buttonhover=", ""))
+                Form1.btbuttonhover = New Bitmap(pth)
             ElseIf temp.StartsWith("maindropdownicon=") = True Then
-                Dim str As String = temp
-
-
-                str = str.Replace("maindropdownicon=", "")
-                Dim pth As String = IO.Path.Combine(AppPath(), path, str)
-                Dim img As New Bitmap(pth)
-
-                Form1.btmaindropdownicon = img
+                Dim pth As String = IO.Path.Combine(AppPath(), path, temp.Replace("maindropdownicon=", ""))
+                Form1.btmaindropdownicon = New Bitmap(pth)
 
             ElseIf temp.StartsWith("expandmenusicon=") = True Then
-                Dim str As String = temp
-
-
-                str = str.Replace("expandmenusicon=", "")
-                Dim pth As String = IO.Path.Combine(AppPath(), path, str)
-                Dim img As New Bitmap(pth)
-
-                Form1.btexpandmenusicon = img
+                Dim pth As String = IO.Path.Combine(AppPath(), path, temp.Replace("expandmenusicon=", ""))
+                Form1.btexpandmenusicon = New Bitmap(pth)
             ElseIf temp.StartsWith("selectoptionicon=") = True Then
-                Dim str As String = temp
-
-
-                str = str.Replace("selectoptionicon=", "")
-                Dim pth As String = IO.Path.Combine(AppPath(), path, str)
-                Dim img As New Bitmap(pth)
-
-                Form1.btselectoptionicon = img
+                Dim pth As String = IO.Path.Combine(AppPath(), path, temp.Replace("selectoptionicon=", ""))
+                Form1.btselectoptionicon = New Bitmap(pth)
             ElseIf temp.StartsWith("exitbcsmcicon=") = True Then
-                Dim str As String = temp
-
-
-                str = str.Replace("exitbcsmcicon=", "")
-                Dim pth As String = IO.Path.Combine(AppPath(), path, str)
-                Dim img As New Bitmap(pth)
-
-                Form1.btexitbcsmcicon = img
+                Dim pth As String = IO.Path.Combine(AppPath(), path, temp.Replace("exitbcsmcicon=", ""))
+                Form1.btexitbcsmcicon = New Bitmap(pth)
             End If
 
         Loop
