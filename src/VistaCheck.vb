@@ -30,7 +30,6 @@ Module VistaCheck
     Public Sub FirstRunCheck()
         Dim iLinesCount As Integer
         Dim ReadFirstRun As IO.StreamReader
-        Dim sFirstRun As String
         Dim WriteFirstRun As IO.StreamWriter
         Dim sModeA As String
         Dim sModeB As String
@@ -43,7 +42,7 @@ Module VistaCheck
         'verify the number of lines, must be 2
         ReadFirstRun = IO.File.OpenText(AppPath() & "\firstrun.ini")
         While ReadFirstRun.Peek <> -1
-            sFirstRun = ReadFirstRun.ReadLine
+            ReadFirstRun.ReadLine()
             iLinesCount += 1
         End While
         ReadFirstRun.Close()
@@ -114,9 +113,8 @@ Module VistaCheck
         Dim iVer As Integer
         Dim iLinesCount As Integer
         Dim ReadFirstRun As IO.StreamReader
-        Dim sFirstRun As String
-        Dim modea As String
-        Dim modeb As String
+        Dim sModeA As String
+        Dim sModeB As String
         Dim bVistaBinary As Boolean
         'Get operatingsystem ID as string. Eg. "4.0" or "5.0"
         'Take the first integer value
@@ -134,7 +132,7 @@ Module VistaCheck
         'verify the number of lines, must be 2
         ReadFirstRun = IO.File.OpenText(AppPath() & "\firstrun.ini")
         While ReadFirstRun.Peek <> -1
-            sFirstRun = ReadFirstRun.ReadLine
+            ReadFirstRun.ReadLine()
             iLinesCount += 1
         End While
         ReadFirstRun.Close()
@@ -145,13 +143,13 @@ Module VistaCheck
         End If
 
         ReadFirstRun = IO.File.OpenText(AppPath() & "\firstrun.ini")
-        modea = ReadFirstRun.ReadLine
-        modeb = ReadFirstRun.ReadLine
+        sModeA = ReadFirstRun.ReadLine
+        sModeB = ReadFirstRun.ReadLine
         ReadFirstRun.Close()
-        If modea = "Yes" Then
+        If sModeA = "Yes" Then
             Exit Sub
         End If
-        If modeb <> "Yes" Then
+        If sModeB <> "Yes" Then
             Exit Sub
         End If
 
