@@ -19,13 +19,12 @@ Partial Public Class Form1
         ' Any runtime error skips only the failing statement and carries on. If CBool fails, for
         ' example, the checkbox keeps its previous state.
         On Error Resume Next
-        Dim Line As String
         Dim intCounter As Integer = 0
         If File.Exists(AppPath() & "\" & "options.ini") = True Then
             Dim objReader As StreamReader
             objReader = File.OpenText(AppPath() & "\" & "options.ini")
             While objReader IsNot Nothing AndAlso objReader.Peek() <> -1
-                Line = objReader.ReadLine()
+                objReader.ReadLine()
                 intCounter = intCounter + 1
             End While
             objReader.Close()
@@ -43,9 +42,7 @@ Partial Public Class Form1
                     Dim ThemeCustomSelected As String = .ReadLine()
                     ' Only these four modes are accepted. Any other value, including an empty
                     ' line, becomes "BCSMC".
-                    If (ModeCustomSelected = "BCSMC" Or ModeCustomSelected = "Fast BCSMC" Or ModeCustomSelected = "BCMP Fixer" Or ModeCustomSelected = "Plugin Editor") Then
-                        ModeCustomSelected = ModeCustomSelected
-                    Else
+                    If Not (ModeCustomSelected = "BCSMC" Or ModeCustomSelected = "Fast BCSMC" Or ModeCustomSelected = "BCMP Fixer" Or ModeCustomSelected = "Plugin Editor") Then
                         ModeCustomSelected = "BCSMC"
                     End If
 
@@ -57,9 +54,7 @@ Partial Public Class Form1
 
                     ModeSelected = ModeCustomSelected
                     LangSelection = LanguageCustomSelected
-                    If ThemeSelection = "Default" Then
-                        ThemeSelection = "Default"
-                    Else
+                    If ThemeSelection <> "Default" Then
                         ThemeSelection = ThemeCustomSelected
                     End If
 

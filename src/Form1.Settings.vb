@@ -365,7 +365,6 @@ Partial Public Class Form1
         End If
     End Sub
     Public Sub GetSettings(ByVal Filename As String) ' reads the settings
-        Dim line As String
         Dim intCounter As Integer
         ' With On Error Resume Next any failing statement is skipped and the next one runs. A line
         ' that is not "True" or "False" leaves its checkbox unchanged.
@@ -378,7 +377,7 @@ Partial Public Class Form1
             ' no control. Only exactly 7 lines is accepted, and an empty file, or one that could
             ' not be opened, counts 0.
             Do While objFile IsNot Nothing AndAlso objFile.Peek <> -1
-                line = objFile.ReadLine()
+                objFile.ReadLine()
                 intCounter += 1
             Loop
             objFile.Close()
@@ -469,7 +468,7 @@ Partial Public Class Form1
             ' Only a file of exactly 2 lines is used. Just the first line, the unpack folder, is
             ' read here; the second is left unread.
             Do While objFile IsNot Nothing AndAlso objFile.Peek <> -1
-                line = objFile.ReadLine()
+                objFile.ReadLine()
                 intCounter += 1
             Loop
             objFile.Close()
