@@ -387,9 +387,9 @@ Partial Public Class Form1
         Dim di As New IO.DirectoryInfo(sPath)
         Dim aryFi As IO.FileInfo() = di.GetFiles("*.Disabled")
         Dim fi As IO.FileInfo
-        Dim b As String
-        Dim c As String
-        Dim d As String
+        Dim sOldPath As String
+        Dim sNewPath As String
+        Dim sName As String
 
         ListBox1.Items.Clear()
         ' Each file adds three list entries in order: a status line, the bare name, then a second
@@ -399,15 +399,15 @@ Partial Public Class Form1
             ' Example: "mod.Disabled" shows as "mod" and becomes "mod.py". Replace is
             ' case-sensitive and removes every ".Disabled" in the name, while GetFiles matches the
             ' pattern without regard to case, so "mod.disabled" would become "mod.disabled.py".
-            d = fi.Name.Replace(".Disabled", "")
-            b = fi.DirectoryName & "\" & fi.Name
-            c = fi.DirectoryName & "\" & fi.Name.Replace(".Disabled", "")
-            ListBox1.Items.Add(d)
+            sName = fi.Name.Replace(".Disabled", "")
+            sOldPath = fi.DirectoryName & "\" & fi.Name
+            sNewPath = fi.DirectoryName & "\" & fi.Name.Replace(".Disabled", "")
+            ListBox1.Items.Add(sName)
             ' Rename raises an error when the target .py already exists. That file keeps its
             ' .Disabled name, the error takes the place of the second status line, and the loop
             ' goes on with the next file.
             Try
-                Rename(b, c & ".py")
+                Rename(sOldPath, sNewPath & ".py")
                 ListBox1.Items.Add(lngarr(143).ToString)
             Catch ex As Exception
                 ListBox1.Items.Add(ex.Message)
@@ -716,21 +716,12 @@ Partial Public Class Form1
         ' At -1 (no selection) the text boxes keep their current contents.
         If ListBox2.SelectedIndex > -1 Then
             Dim indx As Integer
-            Dim Level0 As String
-            Dim Level1 As String
-            Dim Level2 As String
             ' The three lists are parallel, and index i in each belongs to one entry. Reading
             ' ListBox3 or ListBox4 at this index relies on that.
             indx = ListBox2.SelectedIndex
-            Dim a As String = ListBox2.Items(indx)
-            Level0 = a.ToString
-            Dim b As String = ListBox3.Items(indx)
-            Level1 = b.ToString
-            Dim c As String = ListBox4.Items(indx)
-            Level2 = c.ToString
-            TextBox1.Text = Level0
-            TextBox2.Text = Level1
-            TextBox3.Text = Level2
+            TextBox1.Text = ListBox2.Items(indx).ToString
+            TextBox2.Text = ListBox3.Items(indx).ToString
+            TextBox3.Text = ListBox4.Items(indx).ToString
         End If
     End Sub
 
@@ -739,19 +730,10 @@ Partial Public Class Form1
         ListBox4.SelectedIndex = ListBox3.SelectedIndex
         If ListBox2.SelectedIndex > -1 Then
             Dim indx As Integer
-            Dim Level0 As String
-            Dim Level1 As String
-            Dim Level2 As String
             indx = ListBox2.SelectedIndex
-            Dim a As String = ListBox2.Items(indx)
-            Level0 = a.ToString
-            Dim b As String = ListBox3.Items(indx)
-            Level1 = b.ToString
-            Dim c As String = ListBox4.Items(indx)
-            Level2 = c.ToString
-            TextBox1.Text = Level0
-            TextBox2.Text = Level1
-            TextBox3.Text = Level2
+            TextBox1.Text = ListBox2.Items(indx).ToString
+            TextBox2.Text = ListBox3.Items(indx).ToString
+            TextBox3.Text = ListBox4.Items(indx).ToString
         End If
     End Sub
 
@@ -760,19 +742,10 @@ Partial Public Class Form1
         ListBox3.SelectedIndex = ListBox4.SelectedIndex
         If ListBox2.SelectedIndex > -1 Then
             Dim indx As Integer
-            Dim Level0 As String
-            Dim Level1 As String
-            Dim Level2 As String
             indx = ListBox2.SelectedIndex
-            Dim a As String = ListBox2.Items(indx)
-            Level0 = a.ToString
-            Dim b As String = ListBox3.Items(indx)
-            Level1 = b.ToString
-            Dim c As String = ListBox4.Items(indx)
-            Level2 = c.ToString
-            TextBox1.Text = Level0
-            TextBox2.Text = Level1
-            TextBox3.Text = Level2
+            TextBox1.Text = ListBox2.Items(indx).ToString
+            TextBox2.Text = ListBox3.Items(indx).ToString
+            TextBox3.Text = ListBox4.Items(indx).ToString
         End If
     End Sub
 
