@@ -13,7 +13,7 @@ Public Class Compression
     Private Files() As sFiles
     Private NbFiles As Integer
 
-    Private UnByte As Long = 1024
+    Private KiloByte As Long = 1024
 
     Public Sub New(ByVal Zip_File As String, Optional ByVal Password As String = "")
         _Zip_File = Zip_File
@@ -99,7 +99,7 @@ Public Class Compression
         Dim i As Integer
         Dim FOUT As FileStream = File.Create(_Zip_File)
         ' A VB array bound is the upper index, so this buffer holds 1025 bytes.
-        Buffer = New Byte(CType((UnByte), Int32)) {}
+        Buffer = New Byte(CInt(KiloByte)) {}
         Diviseur = 1
         Dim zipStream As ZipOutputStream = New ZipOutputStream(FOUT)
         Form5.ProgressBar2.Maximum = NbFiles
@@ -134,7 +134,7 @@ Public Class Compression
             Loop
             ' Dividing by Diviseur keeps the maximum within Int32 range. Diviseur is not reset per
             ' file, so it can only grow across the loop.
-            Form5.ProgressBar1.Maximum = CType((FIN.Length \ Diviseur), Int32)
+            Form5.ProgressBar1.Maximum = CInt(FIN.Length \ Diviseur)
 
             Try
                 Do While bytesRead < FIN.Length
@@ -162,7 +162,7 @@ Public Class Compression
     Public Sub ExtractAll(ByVal Folder As String)
         Dim zipStream As ZipInputStream
         Dim Entree As ZipEntry
-        Dim Fichier As String, sfichier As String
+        Dim sfichier As String
         Dim ssdir As String
         Dim Buffer() As Byte
         Dim size As Integer
@@ -193,7 +193,7 @@ Public Class Compression
             Exit Sub
         End Try
         Form5.ProgressBar1.Value = 0
-        Form5.ProgressBar1.Maximum = CInt(UnByte)
+        Form5.ProgressBar1.Maximum = CInt(KiloByte)
 
         i = 0
         TailleTotale = 0
@@ -205,7 +205,6 @@ Public Class Compression
 
         Entree = zipStream.GetNextEntry()
         Do Until Entree Is Nothing
-            Fichier = Entree.Name
             TailleTotale += 1
             Entree = zipStream.GetNextEntry()
         Loop
@@ -282,7 +281,7 @@ Public Class Compression
                     ' This bar counts chunks of up to 2049 bytes and wraps to 0 at 1024, so it
                     ' shows activity, not the entry's size.
                     Form5.ProgressBar1.Value += 1
-                    If Form5.ProgressBar1.Value = UnByte Then Form5.ProgressBar1.Value = 0
+                    If Form5.ProgressBar1.Value = KiloByte Then Form5.ProgressBar1.Value = 0
                 Else
                     Exit Do
                 End If
