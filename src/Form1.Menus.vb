@@ -38,7 +38,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Hover and leave swap the button images the way AboutBox1's OKButton handlers do.
     ''' </summary>
-    Private Sub Command1_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Command1.MouseHover, Command2.MouseHover, Command3.MouseHover, Command4.MouseHover, Command5.MouseHover, Button11.MouseHover, _
+    Private Sub MainButtons_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Command1.MouseHover, Command2.MouseHover, Command3.MouseHover, Command4.MouseHover, Command5.MouseHover, Button11.MouseHover, _
         Command1.MouseMove, Command2.MouseMove, Command3.MouseMove, Command4.MouseMove, Command5.MouseMove, Button11.MouseMove
         If bNoSwapImage Then Exit Sub
         If ThemeSelection = "Default" Then
@@ -48,7 +48,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub Command1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Command1.MouseLeave, Command2.MouseLeave, Command3.MouseLeave, Command4.MouseLeave, Command5.MouseLeave, Button11.MouseLeave
+    Private Sub MainButtons_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Command1.MouseLeave, Command2.MouseLeave, Command3.MouseLeave, Command4.MouseLeave, Command5.MouseLeave, Button11.MouseLeave
         If bNoSwapImage Then Exit Sub
         If ThemeSelection = "Default" Then
             CType(sender, Button).BackgroundImage = My.Resources.Image2
