@@ -1,9 +1,3 @@
-Imports System
-Imports ICSharpCode.SharpZipLib.Checksums
-Imports ICSharpCode.SharpZipLib.Zip
-Imports ICSharpCode.SharpZipLib.GZip
-Imports System.Drawing.Printing
-
 Partial Public Class Form1
 
 

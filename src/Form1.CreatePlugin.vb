@@ -1,6 +1,4 @@
 Imports System.Windows.Forms
-Imports ICSharpCode.SharpZipLib.Zip
-Imports System.Runtime.InteropServices
 Imports Microsoft.VisualBasic
 
 Partial Public Class Form1

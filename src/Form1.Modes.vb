@@ -1,8 +1,4 @@
 Imports System.IO
-Imports System.Environment
-Imports System.Runtime.Serialization.Formatters.Binary
-Imports ICSharpCode.SharpZipLib
-Imports System.Math
 Partial Public Class Form1
 
     Private Sub Text1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Text1.TextChanged

@@ -1,6 +1,5 @@
 Imports System.IO
 Imports System.Windows.Forms
-Imports System.Math
 Imports Microsoft.VisualBasic
 Partial Public Class Form1
     ''' <summary>

@@ -1,7 +1,5 @@
-Imports System.Drawing.Drawing2D
 Imports System.Windows.Forms
 Imports System.IO
-Imports ICSharpCode.SharpZipLib.Zip
 
 Partial Public Class Form1
 
