@@ -340,24 +340,24 @@ Partial Public Class Form1
                     SaveText("      Foundation.ShipDef.__dict__[longName].enemyDetails[2] = Foundation.shipList[longName].enemyDetails[2]", Text1.Text & ".py")
 
                     'IDSwap
-                    Dim anzahl As String = 0
+                    Dim TexCounted As Integer = 0
 
                     If Not Text9.Text = "" And Not Text10.Text = "" Then
-                        anzahl = anzahl + 1
+                        TexCounted = TexCounted + 1
                     End If
                     If Not Text11.Text = "" And Not Text12.Text = "" Then
-                        anzahl = anzahl + 1
+                        TexCounted = TexCounted + 1
                     End If
                     If Not Text13.Text = "" And Not Text14.Text = "" Then
-                        anzahl = anzahl + 1
+                        TexCounted = TexCounted + 1
                     End If
                     If Not Text15.Text = "" And Not Text16.Text = "" Then
-                        anzahl = anzahl + 1
+                        TexCounted = TexCounted + 1
                     End If
 
                     ' With one complete pair, the first filled pair in box order is written, and
                     ' the ElseIf chain stops at that match.
-                    If anzahl = 1 Then
+                    If TexCounted = 1 Then
                         If Not Text9.Text = "" And Not Text10.Text = "" Then
                             SaveText("", Text1.Text & ".py")
                             SaveText("", Text1.Text & ".py")
@@ -401,7 +401,7 @@ Partial Public Class Form1
                             SaveText("", Text1.Text & ".py")
                             SaveText("Foundation.ShipDef." & Text17.Text & ".__dict__['SDT Entry'] = " & Text17.Text & "IDSwap", Text1.Text & ".py")
                         End If
-                    ElseIf anzahl = 2 Then
+                    ElseIf TexCounted = 2 Then
                         ' With exactly two complete pairs, exactly one of these six combinations
                         ' matches. The pairs are always listed in box order.
                         If Not Text9.Text = "" And Not Text10.Text = "" And Not Text11.Text = "" And Not Text12.Text = "" Then
@@ -465,13 +465,13 @@ Partial Public Class Form1
                             SaveText("", Text1.Text & ".py")
                             SaveText("Foundation.ShipDef." & Text17.Text & ".__dict__['SDT Entry'] = " & Text17.Text & "IDSwap", Text1.Text & ".py")
                         End If
-                    ElseIf anzahl = 3 Then
+                    ElseIf TexCounted = 3 Then
                         ' With exactly three complete pairs, each counter tallies one three-pair
                         ' set. zaehler1 covers pairs 1-3, zaehler2 pairs 2-4, zaehler3 pairs 1, 3
                         ' and 4, and zaehler4 pairs 1, 2 and 4. Only the set that leaves out the
                         ' empty pair reaches 3. For example, with pairs 1, 2 and 4 filled the
                         ' counters end at 2, 2, 2 and 3, so the zaehler4 branch writes them.
-                        Dim zaehler1, zaehler2, zaehler3, zaehler4 As String
+                        Dim zaehler1, zaehler2, zaehler3, zaehler4 As Integer
 
                         zaehler1 = 0
                         zaehler2 = 0
@@ -498,8 +498,6 @@ Partial Public Class Form1
                             zaehler4 = zaehler4 + 1
                         End If
                         ' When three pairs are complete, exactly one of these four tests holds.
-                        ' The counters are Strings, so each + 1 and each = 3 test converts through
-                        ' a number.
                         If zaehler1 = 3 Then
                             SaveText("", Text1.Text & ".py")
                             SaveText("", Text1.Text & ".py")
@@ -541,7 +539,7 @@ Partial Public Class Form1
                             SaveText("", Text1.Text & ".py")
                             SaveText("Foundation.ShipDef." & Text17.Text & ".__dict__['SDT Entry'] = " & Text17.Text & "IDSwap", Text1.Text & ".py")
                         End If
-                    ElseIf anzahl = 4 Then
+                    ElseIf TexCounted = 4 Then
                         SaveText("", Text1.Text & ".py")
                         SaveText("", Text1.Text & ".py")
                         SaveText("", Text1.Text & ".py")

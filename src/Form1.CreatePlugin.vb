@@ -534,13 +534,10 @@ Partial Public Class Form1
 
 					' 3 ROWS of skin: ##########################################################################
 				ElseIf TexCounted = 3 Then
-					' These counters are Strings; "0" + 1 is worked out numerically and stored
-					' back as "1", and the "= 3" tests below convert the text to a number again
-					' before comparing.
-					Dim LeftFront As String = 0
-					Dim LeftBack As String = 0
-					Dim RightFront As String = 0
-					Dim RightBack As String = 0
+					Dim LeftFront As Integer = 0
+					Dim LeftBack As Integer = 0
+					Dim RightFront As Integer = 0
+					Dim RightBack As Integer = 0
 
 					' In a one-line If, every statement after Then joined by colons belongs to the
 					' If, so all three increments happen only when the 9/10 pair is complete. Each
