@@ -156,7 +156,7 @@ Partial Public Class Form1
                 ' Mono opens no document through the shell: there xdg-open, the desktop's own
                 ' opener, starts the editor.
                 If Environment.OSVersion.Platform = PlatformID.Unix Then
-                    Process.Start("xdg-open", Chr(34) & .FileName & Chr(34))
+                    Process.Start("xdg-open", Chr(34) & .FileName.Replace("\", "/") & Chr(34))
                 Else
                     Process.Start(.FileName)
                 End If

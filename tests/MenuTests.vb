@@ -121,7 +121,7 @@ Public Class MenuTests
                        Dim plugin = ProgramFile(Path.Combine("scripts", "Custom", "Ships", "Edit.py"))
                        Directory.CreateDirectory(Path.GetDirectoryName(plugin))
                        File.WriteAllText(plugin, "import App")
-                       Picks.Enqueue(plugin)
+                       Picks.Enqueue(Forms.Form2.TextBox1.Text & "Edit.py")
                        ClickOn(main.Button11)
                        Assert.True(PumpUntil(Function() File.Exists(Path.Combine(opener, "opened"))))
                        Pump(200)
